@@ -226,6 +226,36 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
+    ''' The twin of Say2ndSpins for the first spins.
+    ''' </summary>
+    Private Function Say1stSpins()
+        w = Now
+        DapiSpeak("Re-Sending All First Spins Now", 5000)
+        While Now.Subtract(w).TotalMilliseconds < interval
+        End While
+        SendFirstSpins()
+        DapiSpeak(" ** All Spins ReSent ** ", 5000)
+    End Function
+
+    ''' <summary>
+    ''' ESPs each listed player the first spin with the day credits, FIRST:xxx07xxx12xxx03:xx40x
+    ''' or SpinEncrypt with True, paced by ESPinterval.
+    ''' </summary>
+    Private Function SendFirstSpins()
+        For Each Row As ListViewItem In ListView1.Items
+            w = Now
+            Dim BetCredits As Integer = myarrday2.GetValue(Array.IndexOf(myarrday, Row.Text))
+            If CB_EncryptNoneAuto.Checked Then
+                SpinEncrypt(Row.Text, True, Row.SubItems(1).Text, Row.SubItems(2).Text, Row.SubItems(3).Text, BetCredits)
+            Else
+                DapiESP(Row.Text, "FIRST:xxx" & Format(CInt(Row.SubItems(1).Text), "00") & "xxx" & Format(CInt(Row.SubItems(2).Text), "00") & "xxx" & Format(CInt(Row.SubItems(3).Text), "00") & ":xx" & BetCredits & "x", 5000)
+            End If
+            While Now.Subtract(w).TotalMilliseconds < ESPinterval
+            End While
+        Next
+    End Function
+
+    ''' <summary>
     ''' Called only for triples. An all-zero spin pays NUD_Payout0. Otherwise the first non-zero
     ''' reel picks the PayOuts entry, so 0,9,9 pays PayOuts(9).
     ''' </summary>
@@ -383,13 +413,40 @@ Partial Public Class Form1
         StatusBar1.Panels(1).Text = ListView1.Items.Count.ToString
     End Function
 
+    ''' <summary>
+    ''' The ListView1 row whose name column is name, else -1.
+    ''' </summary>
+    Private Function AvieIndex(ByVal name As String) As Integer
+        For i As Integer = 0 To ListView1.Items.Count - 1
+            If ListView1.Items(i).Text = name Then Return i
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>
+    ''' Writes SlotsHost.rec in recoverpath, for File > Recover to carry on the game: the round
+    ''' number, the host name, the texts of Button_NextRound and Button_GetRegs (the round's
+    ''' state), a line each, then a line for each ListView1 row with its six columns split by
+    ''' tabs. The points are kept in SlotsHostPoints.hps by ReSort_Points.
+    ''' </summary>
+    Private Function RunBackup()
+        RTB_FileTemp.Text = RoundNumber.ToString & vbLf & hostname & vbLf & Button_NextRound.Text & vbLf & Button_GetRegs.Text & vbLf
+        For Each Row As ListViewItem In ListView1.Items
+            Dim Cells(5) As String
+            For col As Integer = 0 To 5
+                Cells(col) = Row.SubItems(col).Text
+            Next
+            RTB_FileTemp.AppendText(String.Join(vbTab, Cells) & vbLf)
+        Next
+        RTB_FileTemp.SaveFile(recoverpath & "\SlotsHost.rec", RichTextBoxStreamType.PlainText)
+    End Function
+
     Private Function GetHolds()
         Dim CurrentName As String
         Dim CCC As Integer
         Dim R1 As String
         Dim R2 As String
         Dim R3 As String
-        Dim AllFound As Integer
         Dim LoopCounter As Integer
         Dim foundS, foundE As Integer
         Dim ESPString As String
@@ -443,6 +500,14 @@ Partial Public Class Form1
             End If
         End If
         RunBackup()
+        ShowLeftToHold()
+    End Function
+
+    ''' <summary>
+    ''' Shows on Label_lefttohold and the status bar how many listed players have no holds yet.
+    ''' </summary>
+    Private Function ShowLeftToHold()
+        Dim AllFound As Integer
         AllFound = 0
 
         ' AllFound counts players who still have no holds, not players who have them.
@@ -509,6 +574,121 @@ Partial Public Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' By its text: Next Round starts the next round; 1st Spin and 2nd Spin spin, after a
+    ''' countdown of NUD_Countdown seconds when that is above 0, with the button disabled.
+    ''' </summary>
+    Private Sub Button_NextRound_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_NextRound.Click
+        If Button_NextRound.Text = "Next Round" Then
+            StartNextRound()
+        Else
+            Button_NextRound.Enabled = False
+            CountDownTimeLeft = NUD_Countdown.Value
+            If CountDownTimeLeft > 0 Then
+                CountdownTimer.Start()
+            Else
+                SpinReels()
+            End If
+        End If
+    End Sub
+
+    Private Sub CountdownTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CountdownTimer.Tick
+        If CountDownTimeLeft > 0 Then
+            DapiSpeak(CountDownTimeLeft.ToString & "...", 5000)
+            CountDownTimeLeft = CountDownTimeLeft - 1
+        Else
+            CountdownTimer.Stop()
+            SpinReels()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The spin that Button_NextRound reads. The first charges each listed player
+    ''' NUD_ActivationCost from the day credits, spins every row and ESPs the spins; 2nd Spin then
+    ''' waits for Check Holds or its override. The second spin is SecondSpin.
+    ''' </summary>
+    Private Function SpinReels()
+        If Button_NextRound.Text = "2nd Spin" Then
+            SecondSpin()
+            Button_NextRound.Enabled = True
+            Exit Function
+        End If
+        v = Now
+        DapiSpeak("Activating your machine..one moment please..", 5000)
+        For Each Row As ListViewItem In ListView1.Items
+            Dim WhereAmI As Integer = Array.IndexOf(myarrday, Row.Text)
+            myarrday2(WhereAmI) = myarrday2(WhereAmI) - NUD_ActivationCost.Value
+            If RB_OldOdds.Checked Then
+                SpinAll3(Row.Index)
+            Else
+                NewSpinAll(Row.Index)
+            End If
+        Next
+        ReSort_Points()
+        While Now.Subtract(v).TotalMilliseconds < interval
+        End While
+        SendFirstSpins()
+        DapiSpeak(" ** Send in your Holds Now ** ", 5000)
+        Button_NextRound.Text = "2nd Spin"
+        Button_GetRegs.Text = "Get Holds"
+        Button_GetRegs.Enabled = True
+        Button_UpdateHolds.Enabled = True
+        Button_CheckHolds.Enabled = True
+        MI_ESPReqHolds.Enabled = True
+        ShowLeftToHold()
+        RunBackup()
+    End Function
+
+    Private Sub Button_AskForRegs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_AskForRegs.Click
+        If Not DapiIsVZThere() Then MsgBox("VZones is not running") : Exit Sub
+        Dim RegisterMeText As String = "register me!"
+        If CB_EncryptNoneAuto.Checked Then RegisterMeText = "slots card active"
+        DapiSpeak("Registration is open for round " & RoundNumber & " - ESP me " & RegisterMeText & " to play", 5000)
+    End Sub
+
+    ''' <summary>
+    ''' Manual holds: the chosen player's three reels on Label_Reel1-3, green where held.
+    ''' </summary>
+    Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged, ListView1.Click
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
+        Dim Row As ListViewItem = ListView1.SelectedItems(0)
+        TB_ManualHoldsAvie.Text = Row.Text
+        Dim Reels() As Label = {Label_Reel1, Label_Reel2, Label_Reel3}
+        For n As Integer = 0 To 2
+            Reels(n).Text = ""
+            If Row.SubItems(n + 1).Text <> "" Then Reels(n).Text = Returnitem(Row.SubItems(n + 1).Text)
+            ShowHold(Reels(n), Mid(Row.SubItems(4).Text, n + 1, 1) = "1")
+        Next
+    End Sub
+
+    Private Function ShowHold(ByVal Reel As Label, ByVal Held As Boolean)
+        If Held Then
+            Reel.BackColor = Color.LightGreen
+        Else
+            Reel.BackColor = Control.DefaultBackColor
+        End If
+    End Function
+
+    Private Sub Label_Reel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label_Reel1.Click, Label_Reel2.Click, Label_Reel3.Click
+        ShowHold(sender, sender.BackColor <> Color.LightGreen)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the three hold flags of the reel labels into the chosen player's Holds column, as an
+    ''' "i hold 1 0 1" ESP would ("101").
+    ''' </summary>
+    Private Sub Button_UpdateHolds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_UpdateHolds.Click
+        Dim Row As Integer = AvieIndex(TB_ManualHoldsAvie.Text)
+        If Row = -1 Then MsgBox("No Avie Selected") : Exit Sub
+        Dim Holds As String = ""
+        For Each Reel As Label In New Label() {Label_Reel1, Label_Reel2, Label_Reel3}
+            Holds = Holds & IIf(Reel.BackColor = Color.LightGreen, "1", "0")
+        Next
+        ListView1.Items(Row).SubItems(4).Text = Holds
+        ShowLeftToHold()
+        RunBackup()
+    End Sub
+
     Private Sub NUD_NumberOfRounds_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NUD_NumberOfRounds.ValueChanged
         Label_RoundNumber.Text = "Round " + RoundNumber.ToString + " of " + NUD_NumberOfRounds.Value.ToString
     End Sub
@@ -568,7 +748,7 @@ Partial Public Class Form1
             Dim Gone As String = ListView1.Items(id).SubItems(0).Text
             If MsgBox("Are you sure you want to Delete " & Gone.ToString & " ?", vbYesNo) = vbYes Then
                 ListView1.Items.RemoveAt(id)
-                DapiSpeak(Gone.ToString & " has been removed from the list", 5000)
+                DapiSpeak(Gone.ToString & " has been removed from the game", 5000)
                 ' The name slot is set to Nothing and its credits to 0. GetRegs can then reuse
                 ' this slot through IndexOf(Nothing).
                 id = Array.IndexOf(myarrday, Gone)

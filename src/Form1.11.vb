@@ -213,6 +213,14 @@ Partial Public Class Form1
 
         Return myaoi
     End Function
+    ''' <summary>
+    ''' The symbol's name for a reel number, as the labels beside the odds controls give them.
+    ''' </summary>
+    Private Function Returnitem(ByVal reel As Integer) As String
+        Dim symbols() As String = {"Wilds", "Bells", "Grapes", "$'s", "7's", "Gold", "Dimonds", "Hearts", "Gems", "Bar", "Suns", "Lemons", "Apples", "Stars", "Cherry"}
+        Return symbols(reel)
+    End Function
+
     Private Sub CB_AlwaysOnTop_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_AlwaysOnTop.CheckedChanged
         If CB_AlwaysOnTop.Checked = True Then
             Me.TopMost = True

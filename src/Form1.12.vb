@@ -20,6 +20,23 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' Fills the OddsReel strip from the odds controls: reel number i stands OddsReels(i).Value
+    ''' times. The new odds mode takes 0 to 14 only, whose default counts fill the 120 places its
+    ''' spins draw from; the original mode adds 15, No Winner.
+    ''' </summary>
+    Private Function LoadOddsReels()
+        Dim strip As New List(Of Integer)
+        Dim lastreel As Integer = 15
+        If RB_NewOdds.Checked Then lastreel = 14
+        For i As Integer = 0 To lastreel
+            For n As Integer = 1 To OddsReels(i).Value
+                strip.Add(i)
+            Next
+        Next
+        OddsReel = strip.ToArray()
+    End Function
+
+    ''' <summary>
     ''' Fills row x1 with a fresh three-reel result. Each chance setting N is read as 1 in N through
     ''' Next(1, N + 1) = 1. N = 0 gives Next(1, 1), which always returns 1.
     ''' </summary>

@@ -64,6 +64,14 @@ Partial Public Class Form1
     Public Shared CountDownTimeLeft As Int32 = 0
 
     ''' <summary>
+    ''' Times taken from Now around each chat line, for the pause that follows it. They are left
+    ''' untyped because the For loops of ShowPoints* and of SecondSpin and GetHolds count with a
+    ''' and x as well.
+    ''' </summary>
+    Public Shared a, ag, ah, ai, b, c, aa, ba, bb, bc, be, bf, v, w, x, z
+    Public Shared startimer7, startimer8, startimer9, startimer11, endtimer6, endtimer7, endtimer8, endtimer9, endtimer10
+
+    ''' <summary>
     ''' These are instance fields, not Shared, and every slot is Nothing until a control is stored
     ''' in it. OddsReels has 16 slots and PayOuts has 17.
     ''' </summary>

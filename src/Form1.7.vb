@@ -116,6 +116,8 @@ Partial Public Class Form1
         If filename = "" Then filename = recoverpath & "\SlotsHost.sof"
 
         RTB_Temp.LoadFile(filename, RichTextBoxStreamType.PlainText)
+        ' LoadFile can drop the file's last line feed, which ends the last key.
+        RTB_Temp.AppendText(vbLf)
 
         Dim num, i As Integer
 
@@ -312,6 +314,18 @@ Partial Public Class Form1
 
     End Function
 
+    ''' <summary>
+    ''' The whole number written in a settings line, read from its digits alone, so a key name
+    ''' or " = " before it is passed over: "No Of Rounds = 12" gives 12. No digits give 0.
+    ''' </summary>
+    Private Function MakeNumber(ByVal text As String) As Integer
+        Dim digits As String = ""
+        For Each ch As Char In text
+            If Char.IsDigit(ch) Then digits = digits & ch
+        Next
+        Return Val(digits)
+    End Function
+
 
     Public Sub SetControlArray()
         TBArray(0) = myarround
@@ -386,6 +400,7 @@ Partial Public Class Form1
         If filename <> "" Then
 
             RTB_Points.LoadFile(filename, RichTextBoxStreamType.PlainText)
+            RTB_Points.AppendText(vbLf)
             Dim someint, someint2, i2, FoundPos, NamePos, DayPos, MonthPos, WeekPos As Integer
 
             FoundPos = InStr(1, RTB_Points.Text, "============Round Points===============")

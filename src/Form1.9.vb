@@ -637,7 +637,7 @@ Partial Public Class Form1
                             firstline = x
                         End If
                     Loop
-                    namendofline = InStr(firstline, RTB_Temp.Text, ": ")
+                    namendofline = InStr(firstline + 1, RTB_Temp.Text, ": ")
                     ' Chat lines are taken to read "Name: message". The name runs from just after
                     ' the last line feed before the newest mention of hostername up to the first
                     ' ": ". Example: "Bob: hi" LF "Anna: " & hostername gives "Anna".
@@ -683,6 +683,59 @@ Partial Public Class Form1
         End If
 
     End Function
+
+    ''' <summary>
+    ''' Starts round RoundNumber + 1 with blank reels, holds and wins, and an empty round table,
+    ''' or, once the last of NUD_NumberOfRounds is done, says the game is over and starts none.
+    ''' </summary>
+    Private Function StartNextRound()
+        If RoundNumber >= NUD_NumberOfRounds.Value Then
+            DapiSpeak(" ** Game Over - That was the last round ** ", 5000)
+            Button_NextRound.Enabled = False
+            Exit Function
+        End If
+        RoundNumber = RoundNumber + 1
+        Label_RoundNumber.Text = "Round " & RoundNumber & " of " & NUD_NumberOfRounds.Value
+        Array.Clear(myarround, 0, myarround.Length)
+        Array.Clear(myarround2, 0, myarround2.Length)
+        For Each Row As ListViewItem In ListView1.Items
+            For col As Integer = 1 To 5
+                Row.SubItems(col).Text = ""
+            Next
+        Next
+        Button_NextRound.Text = "1st Spin"
+        Button_NextRound.Enabled = True
+        Button_GetRegs.Text = "Get Regs"
+        ' Registration closes from round NUD_CloseAtRound on; 0 never closes it.
+        Dim RegsOpen As Boolean = NUD_CloseAtRound.Value = 0 Or RoundNumber < NUD_CloseAtRound.Value
+        Button_AskForRegs.Enabled = RegsOpen
+        Button_GetRegs.Enabled = RegsOpen
+        ReSort_Points()
+        DapiSpeak("Starting round " & RoundNumber & " of " & NUD_NumberOfRounds.Value, 5000)
+    End Function
+
+    ''' <summary>
+    ''' File > Recover, for a host whose program stopped mid-game: reads back what RunBackup wrote
+    ''' and the points in SlotsHostPoints.hps, and starts again in the same round.
+    ''' </summary>
+    Private Sub MI_Recover_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_Recover.Click
+        If Not IO.File.Exists(recoverpath & "\SlotsHost.rec") Then MsgBox("No Game to Recover") : Exit Sub
+        RTB_FileTemp.LoadFile(recoverpath & "\SlotsHost.rec", RichTextBoxStreamType.PlainText)
+        Dim Lines() As String = Split(RTB_FileTemp.Text, vbLf)
+        RoundNumber = Lines(0)
+        hostname = Lines(1)
+        ListView1.Items.Clear()
+        For n As Integer = 4 To Lines.Length - 1
+            If Lines(n) <> "" Then ListView1.Items.Add(New ListViewItem(Split(Lines(n), vbTab)))
+        Next
+        StatusBar1.Panels(1).Text = ListView1.Items.Count.ToString
+        Label_RoundNumber.Text = "Round " & RoundNumber & " of " & NUD_NumberOfRounds.Value
+        loadpointsfile(recoverpath & "\SlotsHostPoints.hps")
+        If Start(True) Then
+            Button_NextRound.Text = Lines(2)
+            Button_GetRegs.Text = Lines(3)
+        End If
+    End Sub
 
     Private Sub MI_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_exit.Click
         Close()
