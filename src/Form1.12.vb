@@ -19,6 +19,38 @@ Partial Public Class Form1
         Panel_OldOdds.Enabled = False
     End Sub
 
+    Private Sub MI_Editodds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_Editodds.Click
+        GB_PayOutOdds.Visible = True
+        GB_PayOutOdds.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' Puts the odds shown to use in the spins and saves them with the other settings.
+    ''' </summary>
+    Private Sub Button_oddsExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_oddsExit.Click
+        LoadOddsReels()
+        SaveSettings()
+        GB_PayOutOdds.Visible = False
+    End Sub
+
+    Private Sub Button_SavePayouts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_SavePayouts.Click
+        Dim myDialog As New SaveFileDialog
+        myDialog.DefaultExt = "*.sof"
+        myDialog.Filter = "Slots Hoster Settings Files|*.sof"
+        If myDialog.ShowDialog() = DialogResult.OK And myDialog.FileName.Length > 0 Then
+            SaveSettings(myDialog.FileName)
+        End If
+    End Sub
+
+    Private Sub Button_LoadPayouts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_LoadPayouts.Click
+        Dim myLoadDialog As New OpenFileDialog
+        myLoadDialog.DefaultExt = "*.sof"
+        myLoadDialog.Filter = "Slots Hoster Settings Files|*.sof"
+        If myLoadDialog.ShowDialog() = DialogResult.OK And myLoadDialog.FileName.Length > 0 Then
+            LoadSettings(myLoadDialog.FileName)
+        End If
+    End Sub
+
     ''' <summary>
     ''' Fills the OddsReel strip from the odds controls: reel number i stands OddsReels(i).Value
     ''' times. The new odds mode takes 0 to 14 only, whose default counts fill the 120 places its

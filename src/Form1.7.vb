@@ -305,6 +305,11 @@ Partial Public Class Form1
         End If
         ' Runs only after both the odds values and the odds mode are restored.
         LoadOddsReels()
+        ListTopPlayersText()
+
+    End Function
+
+    Private Function ListTopPlayersText()
         ' A single player gets the singular menu text.
         If NUD_ListTopPlayers.Value > 1 Then
             MI_ListTopPlayers.Text = "List Top " & NUD_ListTopPlayers.Value.ToString & " Players"
@@ -326,6 +331,28 @@ Partial Public Class Form1
         Return Val(digits)
     End Function
 
+
+    Private Sub MI_GeneralSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_GeneralSettings.Click
+        GB_GenSettings.BringToFront()
+    End Sub
+
+    Private Sub Button_ExitSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_ExitSettings.Click
+        SaveSettings()
+        Group_regular.BringToFront()
+        ListTopPlayersText()
+    End Sub
+
+    ''' <summary>
+    ''' The talk and ESP delays are the seconds that the chosen item names, in milliseconds:
+    ''' "0.3 Seconds" gives 300.
+    ''' </summary>
+    Private Sub delay_num_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles delay_num.SelectedIndexChanged
+        interval = Val(delay_num.Text) * 1000
+    End Sub
+
+    Private Sub ESPdelay_num_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ESPdelay_num.SelectedIndexChanged
+        ESPinterval = Val(ESPdelay_num.Text) * 1000
+    End Sub
 
     Public Sub SetControlArray()
         TBArray(0) = myarround

@@ -533,6 +533,25 @@ Partial Public Class Form1
         DapiSpeak(message, 5000)
     End Function
 
+    ''' <summary>
+    ''' Says the first NUD_ListTopPlayers entries of the day standings with their points, paced by
+    ''' interval as say_daypoints is.
+    ''' </summary>
+    Private Sub MI_ListTopPlayers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_ListTopPlayers.Click
+        If Not DapiIsVZThere() Then MsgBox("VZones is not running") : Exit Sub
+        If RTB_pointsday.TextLength < 4 Then MsgBox("Error, No Points to Say") : Exit Sub
+        Dim Lines As New List(Of String)
+        Lines.Add("Todays " & Mid(MI_ListTopPlayers.Text, 6))
+        Lines.AddRange(Split(RTB_pointsday.Text, vbLf).Where(Function(Line) Line <> "").Take(NUD_ListTopPlayers.Value))
+        Lines.Add(" ++ End of Points ++ ")
+        For Each message In Lines
+            b = Now
+            DapiSpeak(message, 5000)
+            While Now.Subtract(b).TotalMilliseconds < interval
+            End While
+        Next
+    End Sub
+
     Private Sub Button_saypoints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_saypoints.Click
         Button_saypoints.Enabled = False
 

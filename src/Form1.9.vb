@@ -350,7 +350,7 @@ Partial Public Class Form1
     End Function
 
 
-    Private Sub MenuItemEditMacros_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItemEditMacros_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_EditMacros.Click
         GroupBox_Macro.BringToFront()
         GroupBox_Macro.Enabled = True
     End Sub
@@ -377,6 +377,21 @@ Partial Public Class Form1
         ToolTip1.SetToolTip(Button_macro10, ToolTipText(10))
 
     End Function
+
+    ''' <summary>
+    ''' The macro editor shows the macro of the number chosen.
+    ''' </summary>
+    Private Sub NumericUpDown2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown2.ValueChanged
+        RichTextBox2.Text = MacroArray(NumericUpDown2.Value)
+        GroupBox_Macro.Text = "Macro " & NumericUpDown2.Value.ToString
+    End Sub
+
+    ''' <summary>
+    ''' Buttons 1 to 10 say the macro of their number.
+    ''' </summary>
+    Private Sub Button_macro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_macro1.Click, Button_macro2.Click, Button_macro3.Click, Button_macro4.Click, Button_macro5.Click, Button_macro6.Click, Button_macro7.Click, Button_macro8.Click, Button_macro9.Click, Button_macro10.Click
+        SayMacro(CInt(sender.Text))
+    End Sub
 
     Private Sub Button_SaveMacros_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_SaveMacros.Click
         Dim MacroNo As Integer = NumericUpDown2.Value

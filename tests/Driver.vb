@@ -74,8 +74,25 @@ Module Driver
         BoxTimer.Start()
     End Sub
 
+    ''' <summary>Answers the next file dialog with this file, in the current folder.</summary>
+    Sub AnswerFileDialog(ByVal name As String)
+        FileAnswer = Path.GetFullPath(name)
+    End Sub
+
+    Private FileAnswer As String
+
+    Private Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(child) AllControls(child).Concat({child}))
+    End Function
+
     Private Sub BoxTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles BoxTimer.Tick
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If FileAnswer IsNot Nothing AndAlso open.GetType().Name = "DialogForm" AndAlso open.Visible Then
+                ' The file name box is the one plain combo box that takes typing.
+                AllControls(open).OfType(Of ComboBox).First(Function(box) box.GetType() Is GetType(ComboBox) AndAlso box.DropDownStyle = ComboBoxStyle.DropDown).Text = FileAnswer
+                FileAnswer = Nothing
+                AllControls(open).OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = "Save" Or button.Text.Replace("&", "") = "Open").PerformClick()
+            End If
             Dim text As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             If text IsNot Nothing AndAlso open.Visible Then
                 Boxes.Add(text.GetValue(open))
