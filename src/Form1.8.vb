@@ -544,12 +544,7 @@ Partial Public Class Form1
         Lines.Add("Todays " & Mid(MI_ListTopPlayers.Text, 6))
         Lines.AddRange(Split(RTB_pointsday.Text, vbLf).Where(Function(Line) Line <> "").Take(NUD_ListTopPlayers.Value))
         Lines.Add(" ++ End of Points ++ ")
-        For Each message In Lines
-            b = Now
-            DapiSpeak(message, 5000)
-            While Now.Subtract(b).TotalMilliseconds < interval
-            End While
-        Next
+        SayLines(Lines.ToArray())
     End Sub
 
     Private Sub Button_saypoints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_saypoints.Click
