@@ -213,6 +213,7 @@ Partial Public Class Form1
 
         Return myaoi
     End Function
+
     ''' <summary>
     ''' The symbol's name for a reel number, as the labels beside the odds controls give them.
     ''' </summary>

@@ -331,7 +331,6 @@ Partial Public Class Form1
         Return Val(digits)
     End Function
 
-
     Private Sub MI_GeneralSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_GeneralSettings.Click
         GB_GenSettings.BringToFront()
     End Sub
