@@ -229,10 +229,7 @@ Partial Public Class Form1
     ''' The twin of Say2ndSpins for the first spins.
     ''' </summary>
     Private Function Say1stSpins()
-        w = Now
-        DapiSpeak("Re-Sending All First Spins Now", 5000)
-        While Now.Subtract(w).TotalMilliseconds < interval
-        End While
+        SayLines("Re-Sending All First Spins Now")
         SendFirstSpins()
         DapiSpeak(" ** All Spins ReSent ** ", 5000)
     End Function

@@ -50,6 +50,14 @@ Module Driver
         Return form
     End Function
 
+    ''' <summary>Plays the current round's two spins with whoever is listed, the holds check overridden.</summary>
+    Sub PlayRound(ByVal form As Form1)
+        form.NUD_Countdown.Value = 0
+        form.Button_NextRound.PerformClick()
+        form.MI_OverRideCheck.PerformClick()
+        form.Button_NextRound.PerformClick()
+    End Sub
+
     Function Transcript() As String
         Return File.ReadAllText("vzchat.txt")
     End Function

@@ -5,14 +5,6 @@ Public Class GameTests
         Return New Dictionary(Of String, String) From {{name, text}}
     End Function
 
-    ''' <summary>Plays the current round with whoever is listed, all holds in, to Next Round.</summary>
-    Private Shared Sub PlayRound(ByVal form As Form1)
-        form.NUD_Countdown.Value = 0
-        form.Button_NextRound.PerformClick()
-        form.MI_OverRideCheck.PerformClick()
-        form.Button_NextRound.PerformClick()
-    End Sub
-
     <Fact>
     Sub TheWindowOpensAndMakesOrReadsItsMacrosFile()
         Dim form As Form1 = NewForm()

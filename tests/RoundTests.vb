@@ -167,9 +167,7 @@ Public Class RoundTests
         form.NUD_ActivationCost.Value = 250
         Say("ESP from Anna: register me!")
         form.Button_GetRegs.PerformClick()
-        form.Button_NextRound.PerformClick()
-        form.MI_OverRideCheck.PerformClick()
-        form.Button_NextRound.PerformClick()
+        PlayRound(form)
         form.Button_NextRound.PerformClick()
         Say("ESP from Bob: register me!")
         form.Button_GetRegs.PerformClick()
