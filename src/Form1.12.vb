@@ -53,19 +53,19 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Fills the OddsReel strip from the odds controls: reel number i stands OddsReels(i).Value
-    ''' times. The new odds mode takes 0 to 14 only, whose default counts fill the 120 places its
-    ''' spins draw from; the original mode adds 15, No Winner.
+    ''' times. The new odds mode takes 0 to 14 only, whose default counts fill 120 places; the
+    ''' original mode adds 15, No Winner. Both modes' spins draw from the whole strip.
     ''' </summary>
     Private Function LoadOddsReels()
-        Dim strip As New List(Of Integer)
         Dim lastreel As Integer = 15
         If RB_NewOdds.Checked Then lastreel = 14
+        ReDim OddsReel(-1)
         For i As Integer = 0 To lastreel
             For n As Integer = 1 To OddsReels(i).Value
-                strip.Add(i)
+                ReDim Preserve OddsReel(OddsReel.Length)
+                OddsReel(OddsReel.Length - 1) = i
             Next
         Next
-        OddsReel = strip.ToArray()
     End Function
 
     ''' <summary>
@@ -81,7 +81,7 @@ Partial Public Class Form1
 
         'Generate Reel 1
         If randObj.Next(1, NUD_ChanceofTriple.Value + 1) = 1 Then
-            Rn1 = randObj.Next(0, 120)
+            Rn1 = randObj.Next(0, OddsReel.Length)
             R1 = OddsReel.GetValue(Rn1)
 
             If CB_WildReel.Checked AndAlso randObj.Next(1, NUD_ChanceOfwilds.Value + 1) = 1 Then
@@ -109,7 +109,7 @@ Partial Public Class Form1
             Else
                 R1 = 0
                 While R1 = 0 Or R1 = 14
-                    Rn1 = randObj.Next(0, 120)
+                    Rn1 = randObj.Next(0, OddsReel.Length)
                     R1 = OddsReel.GetValue(Rn1)
                 End While
             End If
@@ -124,7 +124,7 @@ Partial Public Class Form1
             Else
                 R2 = 0
                 While R2 = 0 Or R2 = 14
-                    Rn1 = randObj.Next(0, 120)
+                    Rn1 = randObj.Next(0, OddsReel.Length)
                     R2 = OddsReel.GetValue(Rn1)
                 End While
             End If
@@ -139,7 +139,7 @@ Partial Public Class Form1
                 Else
                     R3 = 0
                     While R3 = 0 Or R3 = 14
-                        Rn1 = randObj.Next(0, 120)
+                        Rn1 = randObj.Next(0, OddsReel.Length)
                         R3 = OddsReel.GetValue(Rn1)
                     End While
                 End If
@@ -211,9 +211,9 @@ Partial Public Class Form1
                         winner = R3
                 End Select
                 ' A win on two respun reels also needs a random strip entry to match the held
-                ' symbol. With ChanceofTriple 10 and the symbol on 12 of 120 entries, that is 1/10
-                ' × 12/120, or 1 in 100.
-                If winnerStop AndAlso winner = OddsReel.GetValue(randObj.Next(0, 120)) Then
+                ' symbol. With ChanceofTriple 10 and the symbol on 12 of the default odds' 120
+                ' entries, that is 1/10 × 12/120, or 1 in 100.
+                If winnerStop AndAlso winner = OddsReel.GetValue(randObj.Next(0, OddsReel.Length)) Then
                     ' Held wild: each new reel is wild with chance 1 in ChanceOfwilds, not gated
                     ' by the wild checkbox. The second copies the first unless the first is wild.
                     If winner = 0 Then
@@ -221,7 +221,7 @@ Partial Public Class Form1
                         tempR2 = 0
                         If randObj.Next(1, NUD_ChanceOfwilds.Value + 1) <> 1 Then
                             While tempR1 = 0
-                                Rn1 = randObj.Next(0, 120)
+                                Rn1 = randObj.Next(0, OddsReel.Length)
                                 tempR1 = OddsReel.GetValue(Rn1)
                             End While
                         End If
@@ -229,7 +229,7 @@ Partial Public Class Form1
                         If randObj.Next(1, NUD_ChanceOfwilds.Value + 1) <> 1 Then
                             If tempR1 = 0 Then
                                 While tempR2 = 0
-                                    Rn1 = randObj.Next(0, 120)
+                                    Rn1 = randObj.Next(0, OddsReel.Length)
                                     tempR2 = OddsReel.GetValue(Rn1)
                                 End While
                             Else
@@ -259,7 +259,7 @@ Partial Public Class Form1
                     Else
                         tempR1 = 0
                         While tempR1 = 0 Or tempR1 = 14
-                            Rn1 = randObj.Next(0, 120)
+                            Rn1 = randObj.Next(0, OddsReel.Length)
                             tempR1 = OddsReel.GetValue(Rn1)
                         End While
                     End If
@@ -273,7 +273,7 @@ Partial Public Class Form1
                         Else
                             tempR2 = 0
                             While tempR2 = 0 Or tempR2 = 14
-                                Rn1 = randObj.Next(0, 120)
+                                Rn1 = randObj.Next(0, OddsReel.Length)
                                 tempR2 = OddsReel.GetValue(Rn1)
                             End While
                         End If
@@ -359,7 +359,7 @@ Partial Public Class Form1
         ElseIf R1 = 0 And R3 = 0 Then
             ' Both held reels are wild, so any nonzero draw, cherry included, is taken.
             While tempR1 = 0
-                Rn1 = randObj.Next(0, 120)
+                Rn1 = randObj.Next(0, OddsReel.Length)
                 tempR1 = OddsReel.GetValue(Rn1)
             End While
         Else
@@ -369,7 +369,7 @@ Partial Public Class Form1
             While winner
                 tempR1 = 0
                 While tempR1 = 0 Or tempR1 = 14
-                    Rn1 = randObj.Next(0, 120)
+                    Rn1 = randObj.Next(0, OddsReel.Length)
                     tempR1 = OddsReel.GetValue(Rn1)
                 End While
                 If (R1 = tempR1 And tempR1 = R3) Or (R1 = 0 And tempR1 = R3) Or (R3 = 0 And R1 = tempR1) Then

@@ -50,12 +50,13 @@ Partial Public Class Form1
             CheckedListBox1.Items.Add(RoundNames(i))
         Next
         Button_PickNumber.Enabled = False
+        GB_TieBreaker.Text = "TieBreaker"
         RTB_TieBreaker.AppendText("Started between " & TiedNames() & vbLf)
         SayLines("Tie Breaker between " & TiedNames(), "Please ESP me a number from 1 to 100")
     End Function
 
     Private Function TiedNames() As String
-        Return String.Join(", ", CheckedListBox1.Items.Cast(Of String))
+        Return String.Join(", ", RoundNames, 0, CheckedListBox1.Items.Count)
     End Function
 
     ''' <summary>Says each line, pausing interval after each.</summary>
@@ -87,7 +88,7 @@ Partial Public Class Form1
             Dim Pick As Integer
             If Sent.Length = 2 AndAlso Sent(0).StartsWith("ESP from ") AndAlso Player > -1 AndAlso Integer.TryParse(Sent(1), Pick) AndAlso Pick >= 1 AndAlso Pick <= 100 Then SetPick(Player, Pick)
         Next
-        Button_PickNumber.Enabled = Not RoundPick.Take(CheckedListBox1.Items.Count).Contains(0)
+        Button_PickNumber.Enabled = Array.IndexOf(RoundPick, 0, 0, CheckedListBox1.Items.Count) = -1
     End Sub
 
     Private Function SetPick(ByVal Player As Integer, ByVal Pick As Integer)
@@ -108,12 +109,24 @@ Partial Public Class Form1
         Button_PickNumber.Enabled = CheckedListBox1.Items.Count > 0
     End Sub
 
-    Private Function StillToPick() As IEnumerable(Of String)
-        Return Enumerable.Range(0, CheckedListBox1.Items.Count).Where(Function(Player) RoundPick(Player) = 0).Select(Function(Player) RoundNames(Player))
+    Private Function StillToPick() As String()
+        Return PickedNear(0, 0)
+    End Function
+
+    ''' <summary>The players whose pick is Distance from Number; no pick yet is 0.</summary>
+    Private Function PickedNear(ByVal Number As Integer, ByVal Distance As Integer) As String()
+        Dim Names(-1) As String
+        For Player As Integer = 0 To CheckedListBox1.Items.Count - 1
+            If Math.Abs(RoundPick(Player) - Number) = Distance Then
+                ReDim Preserve Names(Names.Length)
+                Names(Names.Length - 1) = RoundNames(Player)
+            End If
+        Next
+        Return Names
     End Function
 
     Private Sub Button_NeedsToAnswer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_NeedsToAnswer.Click
-        If StillToPick().Any() Then
+        If StillToPick().Length > 0 Then
             SayLines("Still to pick a number: " & String.Join(", ", StillToPick()))
         Else
             SayLines("Everyone has picked a number")
@@ -145,9 +158,11 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button_PickNumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_PickNumber.Click
         Dim Drawn As Integer = randObj.Next(1, 101)
-        Dim Count As Integer = CheckedListBox1.Items.Count
-        Dim Nearest As Integer = Enumerable.Range(0, Count).Min(Function(Player) Math.Abs(RoundPick(Player) - Drawn))
-        Dim Winners() As String = Enumerable.Range(0, Count).Where(Function(Player) Math.Abs(RoundPick(Player) - Drawn) = Nearest).Select(Function(Player) RoundNames(Player)).ToArray()
+        Dim Nearest As Integer = 100
+        For Player As Integer = 0 To CheckedListBox1.Items.Count - 1
+            If Math.Abs(RoundPick(Player) - Drawn) < Nearest Then Nearest = Math.Abs(RoundPick(Player) - Drawn)
+        Next
+        Dim Winners() As String = PickedNear(Drawn, Nearest)
         RTB_TieBreaker.AppendText("Number drawn " & Drawn & vbLf)
         SayLines("The number is " & Drawn)
         If Winners.Length = 1 Then

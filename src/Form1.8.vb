@@ -540,11 +540,16 @@ Partial Public Class Form1
     Private Sub MI_ListTopPlayers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_ListTopPlayers.Click
         If Not DapiIsVZThere() Then MsgBox("VZones is not running") : Exit Sub
         If RTB_pointsday.TextLength < 4 Then MsgBox("Error, No Points to Say") : Exit Sub
-        Dim Lines As New List(Of String)
-        Lines.Add("Todays " & Mid(MI_ListTopPlayers.Text, 6))
-        Lines.AddRange(Split(RTB_pointsday.Text, vbLf).Where(Function(Line) Line <> "").Take(NUD_ListTopPlayers.Value))
-        Lines.Add(" ++ End of Points ++ ")
-        SayLines(Lines.ToArray())
+        Dim Lines() As String = Split(RTB_pointsday.Text, vbLf)
+        Dim Said As Integer = 0
+        SayLines("Todays " & Mid(MI_ListTopPlayers.Text, 6))
+        For n As Integer = 0 To Lines.Length - 1
+            If Lines(n) <> "" And Said < NUD_ListTopPlayers.Value Then
+                SayLines(Lines(n))
+                Said = Said + 1
+            End If
+        Next
+        SayLines(" ++ End of Points ++ ")
     End Sub
 
     Private Sub Button_saypoints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_saypoints.Click

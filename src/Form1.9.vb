@@ -749,6 +749,7 @@ Partial Public Class Form1
         If Start(True) Then
             Button_NextRound.Text = Lines(2)
             Button_GetRegs.Text = Lines(3)
+            If Lines(2) = "2nd Spin" Then ShowLeftToHold()
         End If
     End Sub
 

@@ -275,9 +275,9 @@ Partial Public Class Form1
     Private Declare Function DapiSpeak Lib "vzdapi.dll" (ByVal txt As String, ByVal Timeout As Integer) As Boolean
     ''' <summary>
     ''' The avatar name comes first and the message second. Both are Strings, so swapping them still
-    ''' compiles.
+    ''' compiles. The message is only read, so it is passed in as LPStr and not copied back.
     ''' </summary>
-    Private Declare Function DapiESP Lib "vzdapi.dll" (ByVal Avatar As String, ByVal txt As String, ByVal Timeout As Integer) As Boolean
+    Private Declare Function DapiESP Lib "vzdapi.dll" (ByVal Avatar As String, <MarshalAs(UnmanagedType.LPStr)> ByVal txt As String, ByVal Timeout As Integer) As Boolean
 
     ''' <summary>
     ''' Auto picks the Unicode entry point on Windows NT-family systems, unlike the ANSI Dapi calls

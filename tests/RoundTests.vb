@@ -76,6 +76,24 @@ Public Class RoundTests
     End Sub
 
     <Fact>
+    Sub EncryptedSpinsReachEachOfSixPlayers()
+        Dim form As Form1 = StartedForm()
+        form.CB_EncryptNoneAuto.Checked = True
+        Dim names() As String = {"Anna", "Bob", "Cleo", "Dora", "Eve", "Finn"}
+        For Each name In names
+            Say("ESP from " & name & ": slots card active")
+        Next
+        form.Button_GetRegs.PerformClick()
+        PlayRound(form)
+        Dim said As String = SaidSince("Host: Activating your machine")
+        For Each name In names
+            Assert.Contains("ESP to " & name & ": FirstSpin:", said)
+            Assert.Contains("ESP to " & name & ": LastSpin:", said)
+        Next
+        form.Close()
+    End Sub
+
+    <Fact>
     Sub TheCountdownSaysTheSecondsLeftAndThenSpins()
         Dim form As Form1 = ThreePlayers()
         form.NUD_Countdown.Value = 2
@@ -118,6 +136,7 @@ Public Class RoundTests
         Assert.Equal("Round 1 of 15", form.Label_RoundNumber.Text)
         Assert.Equal("2nd Spin", form.Button_NextRound.Text)
         Assert.Equal("Get Holds", form.Button_GetRegs.Text)
+        Assert.Equal("Left To Hold = 3", form.Label_lefttohold.Text)
         Assert.Equal(3, form.ListView1.Items.Count)
         Assert.Equal(bob, Reels(form, "Bob"))
         Assert.Equal(2900, DayPoints(form, "Anna"))

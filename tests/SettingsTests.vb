@@ -51,6 +51,25 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Sub TheNewOddsModeSpinsAfterTheOddsWereLoweredInTheOriginalMode()
+        Dim form As Form1 = StartedForm()
+        form.MI_Editodds.PerformClick()
+        form.RB_OldOdds.PerformClick()
+        For i As Integer = 0 To 14
+            CType(form.Controls.Find("ReelOdds" & i, True).Single(), NumericUpDown).Value = 1
+        Next
+        form.RB_NewOdds.PerformClick()
+        form.Button_oddsExit.PerformClick()
+        Say("ESP from Anna: register me!", "ESP from Bob: register me!")
+        form.Button_GetRegs.PerformClick()
+        form.NUD_Countdown.Value = 0
+        form.Button_NextRound.PerformClick()
+        Assert.Contains("ESP to Anna: FIRST:", Transcript())
+        Assert.Contains("ESP to Bob: FIRST:", Transcript())
+        form.Close()
+    End Sub
+
+    <Fact>
     Sub SettingsAreSavedToAndLoadedFromAChosenFile()
         Dim form As Form1 = NewForm()
         form.MI_Editodds.PerformClick()

@@ -81,7 +81,9 @@ Public Class TieBreakerTests
         form.Button_StartTie.PerformClick()
         Say("ESP from Anna: 50", "ESP from Bob: 50")
         form.Button_GetNumbers.PerformClick()
+        form.CheckedListBox1.SelectedIndex = 0
         form.Button_PickNumber.PerformClick()
+        Assert.Equal("TieBreaker", form.GB_TieBreaker.Text)
         Assert.EndsWith("Host: Anna, Bob are equally near and pick again" & vbLf & "Host: Tie Breaker between Anna, Bob" & vbLf & "Host: Please ESP me a number from 1 to 100" & vbLf, Transcript())
         Assert.Equal("Anna,Bob checked ", Listed(form))
         form.Button_GetNumbers.PerformClick()
