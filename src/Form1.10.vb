@@ -348,6 +348,7 @@ Partial Public Class Form1
                         CurrentName = Mid(RTB_Temp.Text, foundS + 9, foundE - foundS - 9)
 
                         LoopCounter = InStr(foundE, RTB_Temp.Text, vbLf)
+                        If LoopCounter < 1 Then LoopCounter = RTB_Temp.TextLength + 1
                         ESPString = Mid(RTB_Temp.Text, foundE + 2, LoopCounter - foundE - 2)
                         ' The whole message, lowercased, must equal the registration phrase for
                         ' the current encryption mode.
@@ -474,6 +475,7 @@ Partial Public Class Form1
                         CurrentName = Mid(RTB_Temp.Text, foundS + 9, foundE - foundS - 9)
 
                         LoopCounter = InStr(foundE, RTB_Temp.Text, vbLf)
+                        If LoopCounter < 1 Then LoopCounter = RTB_Temp.TextLength + 1
                         ESPString = Mid(RTB_Temp.Text, foundE + 2, LoopCounter - foundE - 2)
                         If ESPString.Length = 12 Then
                             If LCase(Mid(ESPString, 1, 7)) = "i hold " Then

@@ -268,7 +268,7 @@ Partial Public Class Form1
                     While winnerStop
                         If randObj.Next(1, NUD_ChanceOfCherry.Value + 1) = 1 Then
                             tempR2 = 14
-                        ElseIf CB_WildReel.Checked AndAlso winner > 0 AndAlso tempR1 > 0 AndAlso R1 <> R2 AndAlso randObj.Next(1, NUD_ChanceOfwilds.Value + 1) = 1 Then
+                        ElseIf CB_WildReel.Checked AndAlso winner > 0 AndAlso tempR1 > 0 AndAlso winner <> tempR1 AndAlso randObj.Next(1, NUD_ChanceOfwilds.Value + 1) = 1 Then
                             tempR2 = 0
                         Else
                             tempR2 = 0

@@ -648,6 +648,7 @@ Partial Public Class Form1
                     ' Moves firstline to the last line feed that comes before nextline.
                     Do While x < nextline
                         x = InStr(firstline + 1, RTB_Temp.Text, Chr(10))
+                        If x = 0 Then x = RTB_Temp.TextLength + 1
                         If x < nextline Then
                             firstline = x
                         End If

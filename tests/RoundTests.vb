@@ -155,7 +155,9 @@ Public Class RoundTests
         Dim form As Form1 = ThreePlayers()
         Say("ESP from Anna: i hold 1 1 1")
         form.Button_NextRound.PerformClick()
-        Say("ESP from Zed: i hold 1 1 1", "ESP from Anna: i hold 1 2 1", "ESP from Bob: i hold 1 1 1", "Cleo: i hold 1 1 1")
+        Say("ESP from Zed: i hold 1 1 1", "ESP from Anna: i hold 1 2 1", "Cleo: i hold 1 1 1")
+        ' The chat's last line may have no line feed yet.
+        File.AppendAllText("vzchat.txt", "ESP from Bob: i hold 1 1 1")
         form.Button_CheckHolds.PerformClick()
         Assert.Equal(3, form.ListView1.Items.Count)
         Assert.Equal("", Row(form, "Anna").SubItems(4).Text)
@@ -172,7 +174,8 @@ Public Class RoundTests
         Row(form, "Bob").Selected = True
         AnswerBoxes(DialogResult.Yes)
         form.MI_DeletePlayer.PerformClick()
-        Say("ESP from Dora: register me!")
+        ' The chat's last line may have no line feed yet.
+        File.AppendAllText("vzchat.txt", "ESP from Dora: register me!")
         form.Button_GetRegs.PerformClick()
         Assert.Equal(New String() {"Anna", "Cleo", "Dora"}, form.ListView1.Items.Cast(Of ListViewItem).Select(Function(item) item.Text).ToArray())
         Assert.DoesNotContain("Bob", form.rtb_pointsday.Text)
