@@ -1,14 +1,5 @@
 Option Strict Off
 
-Imports System.Windows.Forms
-Imports VB = Microsoft.VisualBasic
-Imports System
-Imports Microsoft.Win32
-Imports System.Math
-Imports System.Media
-Imports System.Net.Sockets
-
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

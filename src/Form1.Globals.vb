@@ -1,9 +1,3 @@
-Imports System.Drawing.Imaging
-Imports System.Xml.XPath
-Imports System.Net.Sockets
-Imports System.Threading.Thread
-Imports System.IO.StreamWriter
-Imports System.Data.SqlClient
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,5 @@
 Imports System.IO
 Imports RacHostLib
-Imports Microsoft.Win32
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
