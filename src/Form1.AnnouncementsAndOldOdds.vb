@@ -12,10 +12,10 @@ Partial Public Class Form1
             Dim mypoint As Integer = ListView1.SelectedIndices(0)
             Dim mystringb As String
             If Button_NextRound.Text = "2nd Spin" Then
-                mystringb = ListView1.Items(mypoint).SubItems(0).Text.ToString + "'s 1st Spins were - " + Returnitem(ListView1.Items(mypoint).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(3).Text)
+                mystringb = ListView1.Items(mypoint).SubItems(0).Text + "'s 1st Spins were - " + Returnitem(ListView1.Items(mypoint).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(3).Text)
                 DapiSpeak(mystringb, 5000)
             ElseIf Button_NextRound.Text = "Next Round" Then
-                mystringb = ListView1.Items(mypoint).SubItems(0).Text.ToString + "'s Last Spins were - " + Returnitem(ListView1.Items(mypoint).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(3).Text)
+                mystringb = ListView1.Items(mypoint).SubItems(0).Text + "'s Last Spins were - " + Returnitem(ListView1.Items(mypoint).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(3).Text)
                 DapiSpeak(mystringb, 5000)
             Else
                 MsgBox("No Spin Data to Say")
@@ -30,11 +30,11 @@ Partial Public Class Form1
             Dim mystringa As String
             Dim mystringb As String
             If Button_NextRound.Text = "2nd Spin" Then
-                mystringa = ListView1.Items(mypoint).SubItems(0).Text.ToString
+                mystringa = ListView1.Items(mypoint).SubItems(0).Text
                 mystringb = "Your 1st Spins were - " + Returnitem(ListView1.Items(mypoint).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(3).Text)
                 DapiESP(mystringa, mystringb, 5000)
             ElseIf Button_NextRound.Text = "Next Round" Then
-                mystringa = ListView1.Items(mypoint).SubItems(0).Text.ToString
+                mystringa = ListView1.Items(mypoint).SubItems(0).Text
                 mystringb = "Your Last Spins were - " + Returnitem(ListView1.Items(mypoint).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(3).Text)
                 DapiESP(mystringa, mystringb, 5000)
             Else
@@ -152,13 +152,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Function SpinEncrypt(ByVal Aviename As String, ByVal FirstSpin As Boolean, ByVal r1 As Integer, ByVal r2 As Integer, ByVal r3 As Integer, ByVal Points As Integer)
         Dim randomparta As Integer
-        Dim randomsubtract As Integer
-        Dim how, how2 As Integer
         ' One base offset, 65-229, shifts every character. The largest code is 229 + 14 = 243,
         ' which stays inside Chr's 0-255 range.
         randomparta = randObj.Next(65, 230)
-        randomsubtract = 1
-        how = 1
 
         Dim myenctyptedtext As String = ""
 
@@ -192,7 +188,6 @@ Partial Public Class Form1
         myenctyptedtext = Replace(myenctyptedtext, "·", "(")
         myenctyptedtext = Replace(myenctyptedtext, "¸", ")")
         myenctyptedtext = Replace(myenctyptedtext, "¹", "*")
-        Dim myaoi As Object
         Dim mystring As String
         If FirstSpin = True Then
             mystring = "FirstSpin:" + myenctyptedtext + ":" + Points.ToString
@@ -201,8 +196,6 @@ Partial Public Class Form1
             mystring = "LastSpin:" + myenctyptedtext + ":" + Points.ToString
             DapiESP(Aviename, mystring, 5000)
         End If
-
-        Return myaoi
     End Function
 
     ''' <summary>
@@ -251,12 +244,7 @@ Partial Public Class Form1
 
         For i = 0 To ListView1.Items.Count - 1
             startimer8 = Now
-            Dim item As ListViewItem.ListViewSubItem
-            item = ListView1.Items(i).SubItems(0)
-
-            mystring = item.Text
-            DapiSpeak(mystring, 5000)
-            item.Text = mystring
+            DapiSpeak(ListView1.Items(i).SubItems(0).Text, 5000)
             endtimer7 = Now
             mypause = endtimer7.Subtract(startimer8)
             While mypause.TotalMilliseconds < intervaL
@@ -355,12 +343,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub MI_Reset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_Reset.Click
-        Dim answer As Integer
+        Dim answer As MsgBoxResult
         Dim mystring As String
         Dim mypause As TimeSpan
         answer = MsgBox("Are you sure you want to reset?", MsgBoxStyle.YesNo)
-        ' 6 is the Yes result of MsgBox.
-        If answer = 6 Then
+        If answer = MsgBoxResult.Yes Then
             startimer11 = Now
             mystring = "Resetting Hoster...."
             DapiSpeak(mystring, 5000)
@@ -422,7 +409,6 @@ Partial Public Class Form1
     ''' </summary>
     Private Function SpinAll3(ByVal x1 As Integer)
         Dim r1, r2, r3 As Integer
-        Dim howmany As Object
         Dim wildreel As Integer
         ' With the wild reel off, 0 is redrawn until another value comes up, so 0 never starts a
         ' spin. With it on, 0 can come straight from OddsReel.
@@ -476,9 +462,6 @@ Partial Public Class Form1
         End While
         ListView1.Items(x1).SubItems(splitspin).Text = r3
 
-
-        Return howmany
-
     End Function
     ''' <summary>
     ''' Rerolls row x1 for the second spin. holds has one character per reel, and "1" keeps that
@@ -486,7 +469,6 @@ Partial Public Class Form1
     ''' </summary>
     Private Function NotAll(ByVal x1 As Integer, ByVal holds As String)
         Dim r1, r2, r3 As Integer
-        Dim howmany As Object
         Dim myhold As Integer
         Dim wildreel As Integer
         If CB_WildReel.Checked = True Then
@@ -564,8 +546,5 @@ Partial Public Class Form1
             End If
 
         End If
-
-        Return howmany
-
     End Function
 End Class

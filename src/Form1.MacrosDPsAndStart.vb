@@ -39,7 +39,7 @@ Partial Public Class Form1
     ''' than 3 chars. It then merges day points into month points the same way as roundtoday2 and
     ''' empties the day arrays.
     ''' </summary>
-    Private Shadows Function Day_to_month()
+    Private Function Day_to_month()
         'Need to copy day points to month points
         Static d As Date
 
@@ -120,7 +120,7 @@ Partial Public Class Form1
     ''' Sends a macro one line at a time, split on line feeds, skipping empty lines and pausing
     ''' interval ms after each line.
     ''' </summary>
-    Private Shadows Function SayMacro(ByVal MacroNo As Integer)
+    Private Function SayMacro(ByVal MacroNo As Integer)
         Static t1, t2 As Date
         ' The form stays disabled while the macro is sent and is enabled again on every path,
         ' including when no macro is stored.
@@ -361,7 +361,7 @@ Partial Public Class Form1
         End If
 
     End Sub
-    Private Shadows Function SetMacroToolTips()
+    Private Function SetMacroToolTips()
         ToolTip1.SetToolTip(Button_macro1, ToolTipText(1))
         ToolTip1.SetToolTip(Button_macro2, ToolTipText(2))
         ToolTip1.SetToolTip(Button_macro3, ToolTipText(3))
@@ -482,7 +482,7 @@ Partial Public Class Form1
                 ' AlreadyWon needs a free Nothing slot for every winner until it is reset.
                 x = Array.IndexOf(AlreadyWon, Nothing)
                 AlreadyWon.SetValue(ListView1.Items.Item(fake).SubItems(0).Text, x)
-                thistext = ListView1.Items.Item(fake).SubItems(0).Text.ToString
+                thistext = ListView1.Items.Item(fake).SubItems(0).Text
                 Dim drawnmessage As String
 
                 'get over above array problem a different way!
@@ -490,7 +490,7 @@ Partial Public Class Form1
 
                 DapiESP(thistext, drawnmessage, 5000)
 
-                drawnmessage = "The Winner Is - " + ListView1.Items.Item(fake).SubItems(0).Text.ToString 'get over above array problem a different way!
+                drawnmessage = "The Winner Is - " + ListView1.Items.Item(fake).SubItems(0).Text 'get over above array problem a different way!
                 DapiSpeak(drawnmessage, 5000)
 
             End If
@@ -601,13 +601,12 @@ Partial Public Class Form1
 
         t2 = Now
         tl = t2.Subtract(t1)
-        Dim fakestr As Object
+        Dim fakestr As New String(ChrW(0), 32678)
         ' Polls the chat text for up to 10 seconds from t1, and only while hostname is still
         ' "Unknown". If the name is already known, the search is skipped and the game starts.
         Do While hostname = "Unknown" And fake = 0 And tl.TotalSeconds < 10
             RTB_Temp.Clear()
-            fakestr = New [String](ChrW(0), 32678)
-            RTB_Temp.Text = DapiGetText(CStr(fakestr), Len(fakestr), 5000)
+            RTB_Temp.Text = DapiGetText(fakestr, Len(fakestr), 5000)
             ' Waits for at least 5 chars of chat text. It gives up if DapiIsVZThere fails or 10
             ' seconds pass.
             Do While RTB_Temp.TextLength < 5 And fake = 0
@@ -615,7 +614,7 @@ Partial Public Class Form1
                     MsgBox("VZones is not running")
                     fake = 1
                 Else
-                    RTB_Temp.Text = DapiGetText(CStr(fakestr), Len(fakestr), 5000)
+                    RTB_Temp.Text = DapiGetText(fakestr, Len(fakestr), 5000)
                 End If
                 t2 = Now
                 tl = t2.Subtract(t1)
@@ -741,7 +740,7 @@ Partial Public Class Form1
         For n As Integer = 4 To Lines.Length - 1
             If Lines(n) <> "" Then ListView1.Items.Add(New ListViewItem(Split(Lines(n), vbTab)))
         Next
-        StatusBar1.Panels(1).Text = ListView1.Items.Count.ToString
+        SBP_PlayersAmount.Text = ListView1.Items.Count.ToString
         Label_RoundNumber.Text = "Round " & RoundNumber & " of " & NUD_NumberOfRounds.Value
         loadpointsfile(recoverpath & "\SlotsHostPoints.hps")
         If Start(True) Then

@@ -73,15 +73,14 @@ Partial Public Class Form1
     ''' </summary>
     Private Function NewSpinAll(ByVal x1 As Integer)
 
-        Dim Rn1, R1, R2, R3 As Integer
+        Dim R1, R2, R3 As Integer
         ' On a triple, reels 2 and 3 copy reel 1 unless each turns wild on its own roll while the
         ' wild reel is on.
         Dim winnerStop As Boolean = True
 
         'Generate Reel 1
         If randObj.Next(1, NUD_ChanceofTriple.Value + 1) = 1 Then
-            Rn1 = randObj.Next(0, OddsReel.Length)
-            R1 = OddsReel.GetValue(Rn1)
+            R1 = OddsReel.GetValue(randObj.Next(0, OddsReel.Length))
 
             If CB_WildReel.Checked AndAlso randObj.Next(1, NUD_ChanceOfwilds.Value + 1) = 1 Then
                 R2 = 0
@@ -108,8 +107,7 @@ Partial Public Class Form1
             Else
                 R1 = 0
                 While R1 = 0 Or R1 = 14
-                    Rn1 = randObj.Next(0, OddsReel.Length)
-                    R1 = OddsReel.GetValue(Rn1)
+                    R1 = OddsReel.GetValue(randObj.Next(0, OddsReel.Length))
                 End While
             End If
 
@@ -123,8 +121,7 @@ Partial Public Class Form1
             Else
                 R2 = 0
                 While R2 = 0 Or R2 = 14
-                    Rn1 = randObj.Next(0, OddsReel.Length)
-                    R2 = OddsReel.GetValue(Rn1)
+                    R2 = OddsReel.GetValue(randObj.Next(0, OddsReel.Length))
                 End While
             End If
 
@@ -138,8 +135,7 @@ Partial Public Class Form1
                 Else
                     R3 = 0
                     While R3 = 0 Or R3 = 14
-                        Rn1 = randObj.Next(0, OddsReel.Length)
-                        R3 = OddsReel.GetValue(Rn1)
+                        R3 = OddsReel.GetValue(randObj.Next(0, OddsReel.Length))
                     End While
                 End If
 
@@ -173,7 +169,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Function NewNotAll(ByVal x1 As Integer, ByVal holds As String)
 
-        Dim Rn1, winner, R1, R2, R3 As Integer
+        Dim winner, R1, R2, R3 As Integer
         Dim tempR1, tempR2 As Integer
         Dim winnerStop As Boolean = True
 
@@ -220,16 +216,14 @@ Partial Public Class Form1
                         tempR2 = 0
                         If randObj.Next(1, NUD_ChanceOfwilds.Value + 1) <> 1 Then
                             While tempR1 = 0
-                                Rn1 = randObj.Next(0, OddsReel.Length)
-                                tempR1 = OddsReel.GetValue(Rn1)
+                                tempR1 = OddsReel.GetValue(randObj.Next(0, OddsReel.Length))
                             End While
                         End If
 
                         If randObj.Next(1, NUD_ChanceOfwilds.Value + 1) <> 1 Then
                             If tempR1 = 0 Then
                                 While tempR2 = 0
-                                    Rn1 = randObj.Next(0, OddsReel.Length)
-                                    tempR2 = OddsReel.GetValue(Rn1)
+                                    tempR2 = OddsReel.GetValue(randObj.Next(0, OddsReel.Length))
                                 End While
                             Else
                                 tempR2 = tempR1
@@ -258,8 +252,7 @@ Partial Public Class Form1
                     Else
                         tempR1 = 0
                         While tempR1 = 0 Or tempR1 = 14
-                            Rn1 = randObj.Next(0, OddsReel.Length)
-                            tempR1 = OddsReel.GetValue(Rn1)
+                            tempR1 = OddsReel.GetValue(randObj.Next(0, OddsReel.Length))
                         End While
                     End If
 
@@ -272,8 +265,7 @@ Partial Public Class Form1
                         Else
                             tempR2 = 0
                             While tempR2 = 0 Or tempR2 = 14
-                                Rn1 = randObj.Next(0, OddsReel.Length)
-                                tempR2 = OddsReel.GetValue(Rn1)
+                                tempR2 = OddsReel.GetValue(randObj.Next(0, OddsReel.Length))
                             End While
                         End If
 
@@ -337,7 +329,7 @@ Partial Public Class Form1
     ''' copies R1 or returns a wild, one in three each. With the wild reel off it always copies R3.
     ''' </summary>
     Private Function Return1Spin(ByVal winner As Boolean, ByVal R1 As Integer, ByVal R3 As Integer) As Integer
-        Dim Rn1, tempR1, tempR2 As Integer
+        Dim tempR1, tempR2 As Integer
 
         If CB_WildReel.Checked Then
             tempR2 = randObj.Next(1, 4)
@@ -358,8 +350,7 @@ Partial Public Class Form1
         ElseIf R1 = 0 And R3 = 0 Then
             ' Both held reels are wild, so any nonzero draw, cherry included, is taken.
             While tempR1 = 0
-                Rn1 = randObj.Next(0, OddsReel.Length)
-                tempR1 = OddsReel.GetValue(Rn1)
+                tempR1 = OddsReel.GetValue(randObj.Next(0, OddsReel.Length))
             End While
         Else
             ' Redraw, skipping wilds and cherries, until the result does not complete a win with
@@ -368,8 +359,7 @@ Partial Public Class Form1
             While winner
                 tempR1 = 0
                 While tempR1 = 0 Or tempR1 = 14
-                    Rn1 = randObj.Next(0, OddsReel.Length)
-                    tempR1 = OddsReel.GetValue(Rn1)
+                    tempR1 = OddsReel.GetValue(randObj.Next(0, OddsReel.Length))
                 End While
                 If (R1 = tempR1 And tempR1 = R3) Or (R1 = 0 And tempR1 = R3) Or (R3 = 0 And R1 = tempR1) Then
                     winner = True

@@ -399,8 +399,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Function say_roundpoints()
         Dim message As String
-        Dim question As Object
-        Dim n As Object
+        Dim question As Integer
+        Dim n As Integer
         Dim ts As TimeSpan
 
         ' n is 1-based because InStr and Mid count from 1.
@@ -428,10 +428,10 @@ Partial Public Class Form1
                 a = Now
                 ' Text from a RichTextBox ends each line with a line feed only, so vbLf marks
                 ' where each entry ends.
-                question = InStr(CType(n, Integer), RTB_pointsround.Text, vbLf)
+                question = InStr(n, RTB_pointsround.Text, vbLf)
                 ' A length of question - n stops just before the line feed. For "Ann = 5" with its
                 ' line feed at position 8 and n = 1, Mid returns 7 characters.
-                message = Mid(RTB_pointsround.Text, CType(n, Integer), CType(question - n, Integer)) 'message without the comma/carriage return
+                message = Mid(RTB_pointsround.Text, n, question - n) 'message without the comma/carriage return
 
                 DapiSpeak(message, 5000)
 
@@ -454,8 +454,8 @@ Partial Public Class Form1
 
     Private Function say_daypoints()
         Dim message As String
-        Dim question As Object
-        Dim n As Object
+        Dim question As Integer
+        Dim n As Integer
         Dim ts As TimeSpan
         n = 1
         If Not DapiIsVZThere() Then MsgBox("VZones is not running") : Exit Function
@@ -476,8 +476,8 @@ Partial Public Class Form1
         'get message
         Do While n < RTB_pointsday.TextLength
             b = Now
-            question = InStr(CType(n, Integer), RTB_pointsday.Text, vbLf)
-            message = Mid(RTB_pointsday.Text, CType(n, Integer), CType(question - n, Integer)) 'message without the comma/carriage return
+            question = InStr(n, RTB_pointsday.Text, vbLf)
+            message = Mid(RTB_pointsday.Text, n, question - n) 'message without the comma/carriage return
             DapiSpeak(message, 5000)
 
             ah = Now                'Get time From System Clock
@@ -496,8 +496,8 @@ Partial Public Class Form1
 
     Private Function say_monthpoints()
         Dim message As String
-        Dim question As Object
-        Dim n As Object
+        Dim question As Integer
+        Dim n As Integer
         Dim ts As TimeSpan
         n = 1
         If Not DapiIsVZThere() Then MsgBox("VZones is not running") : Exit Function
@@ -517,8 +517,8 @@ Partial Public Class Form1
         'get message
         Do While n < RTB_pointsmonth.TextLength
             c = Now                 'Get time From System Clock
-            question = InStr(CType(n, Integer), RTB_pointsmonth.Text, vbLf)
-            message = Mid(RTB_pointsmonth.Text, CType(n, Integer), CType(question - n, Integer)) 'message without the comma/carriage return
+            question = InStr(n, RTB_pointsmonth.Text, vbLf)
+            message = Mid(RTB_pointsmonth.Text, n, question - n) 'message without the comma/carriage return
             DapiSpeak(message, 5000)
             ai = Now                'Get time From System Clock
             ts = ai.Subtract(c)         'Subtract the first time from second

@@ -134,7 +134,7 @@ Partial Public Class Form1
             If CB_EncryptNoneAuto.Checked Then
                 SpinEncrypt(CurrentName, False, R1, R2, R3, BetCredits)
             Else
-                DapiESP(CurrentName, "FINAL:xxx" + R1S.ToString + "xxx" + R2S.ToString + "xxx" + R3S.ToString + ":xx" + BetCredits.ToString + "x", 5000)
+                DapiESP(CurrentName, "FINAL:xxx" + R1S + "xxx" + R2S + "xxx" + R3S + ":xx" + BetCredits.ToString + "x", 5000)
             End If
 
             ' The gap is measured from before the send, so the send time counts toward
@@ -150,9 +150,9 @@ Partial Public Class Form1
         DapiSpeak(" ** Spin your Reel's Now ** ", 5000)
         Label_lefttohold.Text = "Left To Hold = N/A"
         Label_lefttohold.ForeColor = Control.DefaultForeColor
-        StatusBar1.Panels(7).Text = Triples.ToString
+        SBP_TriplesAmount.Text = Triples.ToString
         Label_Triples.Text = "Triples = " + Triples.ToString
-        StatusBar1.Panels(10).Text = Cherries.ToString
+        SBP_CherriesAmount.Text = Cherries.ToString
         Label_Cherries.Text = "Cherries / Wilds = " + Cherries.ToString
 
         ' These stay disabled after the final spins, so no registrations or holds are taken until
@@ -210,7 +210,7 @@ Partial Public Class Form1
             If CB_EncryptNoneAuto.Checked Then
                 SpinEncrypt(CurrentName, False, R1, R2, R3, BetCredits)
             Else
-                DapiESP(CurrentName, "FINAL:xxx" + R1S.ToString + "xxx" + R2S.ToString + "xxx" + R3S.ToString + ":xx" + BetCredits.ToString + "x", 5000)
+                DapiESP(CurrentName, "FINAL:xxx" + R1S + "xxx" + R2S + "xxx" + R3S + ":xx" + BetCredits.ToString + "x", 5000)
             End If
 
             bb = Now
@@ -320,7 +320,7 @@ Partial Public Class Form1
             MsgBox("VZones is not running")
         Else
             RTB_Temp.Clear()
-            Dim FString As Object = New String(Char.MinValue, 32678)
+            Dim FString As New String(Char.MinValue, 32678)
             RTB_Temp.Text = DapiGetText(FString, Len(FString), 5000)
             ' Fewer than 5 characters is treated as a timeout, and nothing is parsed.
             If RTB_Temp.TextLength < 5 Then 'Dapi TimeOut
@@ -408,7 +408,7 @@ Partial Public Class Form1
         ListView1.Sort()
         RunBackup()
         ReSort_Points()
-        StatusBar1.Panels(1).Text = ListView1.Items.Count.ToString
+        SBP_PlayersAmount.Text = ListView1.Items.Count.ToString
     End Function
 
     ''' <summary>
@@ -452,7 +452,7 @@ Partial Public Class Form1
             MsgBox("VZones is not running")
         Else
             RTB_Temp.Clear()
-            Dim FString As Object = New String(Char.MinValue, 32678)
+            Dim FString As New String(Char.MinValue, 32678)
             RTB_Temp.Text = DapiGetText(FString, Len(FString), 5000)
             If RTB_Temp.TextLength < 5 Then 'Dapi TimeOut
                 MsgBox("DapiTimeOut - No Text Grabbed")
@@ -517,7 +517,7 @@ Partial Public Class Form1
 
         Next
 
-        StatusBar1.Panels(4).Text = AllFound.ToString
+        SBP_Left2HoldAmount.Text = AllFound.ToString
         If AllFound = 0 Then
             Label_lefttohold.Text = "All Holds Are In!!"
             Label_lefttohold.ForeColor = Color.Green
@@ -535,7 +535,6 @@ Partial Public Class Form1
         z = Now
         Dim alles As TimeSpan
         Dim Counter As Integer
-        Dim SubI As ListViewItem.ListViewSubItem
         DapiSpeak("Checking everyone has send in their Holds", 5000)
         be = Now
         alles = be.Subtract(z)
@@ -551,8 +550,7 @@ Partial Public Class Form1
             If ListView1.Items(Counter).SubItems(4).Text = "" Then
                 cap = False
                 z = Now
-                SubI = ListView1.Items(Counter).SubItems(0)
-                DapiSpeak(SubI.Text, 5000)
+                DapiSpeak(ListView1.Items(Counter).SubItems(0).Text, 5000)
                 be = Now
                 alles = be.Subtract(z)
 
@@ -709,19 +707,11 @@ Partial Public Class Form1
     Private Sub MI_ESPNoneHolders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_ESPNoneHolders.Click
         Dim cap As Boolean = True
         Dim Counter As Integer
-        Dim SubI As ListViewItem.ListViewSubItem
-        Dim N As String
-        Dim N2 As String
         For Counter = 0 To ListView1.Items.Count - 1
             If ListView1.Items(Counter).SubItems(4).Text = "" Then
                 cap = False
                 aa = Now
-                SubI = ListView1.Items(Counter).SubItems(0)
-                N2 = SubI.Text
-                N = "I have not yet received your Holds, Please send them in now"
-                DapiESP(N2, N, 5000)
-                ' N2 holds the same text, so the name cell keeps its value.
-                SubI.Text = N2
+                DapiESP(ListView1.Items(Counter).SubItems(0).Text, "I have not yet received your Holds, Please send them in now", 5000)
                 bf = Now
                 Dim myalsdk As TimeSpan = bf.Subtract(aa)
 
@@ -745,9 +735,9 @@ Partial Public Class Form1
         If ListView1.SelectedIndices.Count > 0 Then
             Dim id As Integer = ListView1.SelectedIndices(0)
             Dim Gone As String = ListView1.Items(id).SubItems(0).Text
-            If MsgBox("Are you sure you want to Delete " & Gone.ToString & " ?", vbYesNo) = vbYes Then
+            If MsgBox("Are you sure you want to Delete " & Gone & " ?", vbYesNo) = vbYes Then
                 ListView1.Items.RemoveAt(id)
-                DapiSpeak(Gone.ToString & " has been removed from the game", 5000)
+                DapiSpeak(Gone & " has been removed from the game", 5000)
                 ' The name slot is set to Nothing and its credits to 0. GetRegs can then reuse
                 ' this slot through IndexOf(Nothing).
                 id = Array.IndexOf(myarrday, Gone)
@@ -758,7 +748,7 @@ Partial Public Class Form1
             End If
             RunBackup()
             ReSort_Points()
-            StatusBar1.Panels(1).Text = ListView1.Items.Count.ToString
+            SBP_PlayersAmount.Text = ListView1.Items.Count.ToString
         Else
             MsgBox("No Avie Selected")
         End If
@@ -774,7 +764,6 @@ Partial Public Class Form1
             If ListView1.Items(id).SubItems(1).Text <> "" AndAlso ListView1.Items(id).SubItems(2).Text <> "" AndAlso ListView1.Items(id).SubItems(3).Text <> "" Then
 
                 Dim InHandName As String = ListView1.Items(id).SubItems(0).Text
-                InHandName = ListView1.Items(id).SubItems(0).Text
                 Dim R1S As String
                 Dim R2S As String
                 Dim R3S As String
@@ -808,13 +797,13 @@ Partial Public Class Form1
                     If CB_EncryptNoneAuto.Checked Then
                         SpinEncrypt(InHandName, True, R1, R2, R3, creditsplayed)
                     Else
-                        DapiESP(InHandName, "FIRST:xxx" + R1S.ToString + "xxx" + R2S.ToString + "xxx" + R3S.ToString + ":xx" + creditsplayed.ToString + "x", 5000)
+                        DapiESP(InHandName, "FIRST:xxx" + R1S + "xxx" + R2S + "xxx" + R3S + ":xx" + creditsplayed.ToString + "x", 5000)
                     End If
                 ElseIf Button_NextRound.Text = "Next Round" Then
                     If CB_EncryptNoneAuto.Checked Then
                         SpinEncrypt(InHandName, False, R1, R2, R3, creditsplayed)
                     Else
-                        DapiESP(InHandName, "FINAL:xxx" + R1S.ToString + "xxx" + R2S.ToString + "xxx" + R3S.ToString + ":xx" + creditsplayed.ToString + "x", 5000)
+                        DapiESP(InHandName, "FINAL:xxx" + R1S + "xxx" + R2S + "xxx" + R3S + ":xx" + creditsplayed.ToString + "x", 5000)
                     End If
                 Else
                     MsgBox("No Spin Data to Say")
@@ -834,14 +823,7 @@ Partial Public Class Form1
             GetHolds()
             Dim TheID As Integer = ListView1.SelectedIndices(0)
             If ListView1.Items(TheID).SubItems(4).Text = "" Then 'Only ESP IF no holds
-                Dim SubI As ListViewItem.ListViewSubItem
-                Dim N As String
-                Dim N2 As String
-                SubI = ListView1.Items(TheID).SubItems(0)
-                N2 = SubI.Text
-                N = "I have not yet received your Holds, Please send them in now"
-                DapiESP(N2, N, 5000)
-                SubI.Text = N2
+                DapiESP(ListView1.Items(TheID).SubItems(0).Text, "I have not yet received your Holds, Please send them in now", 5000)
             Else
                 MsgBox("Holds already received")
             End If

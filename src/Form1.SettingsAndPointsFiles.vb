@@ -10,14 +10,11 @@ Partial Public Class Form1
         ' is built or parsed. Reading Handle creates the window if it does not exist yet, which
         ' SendMessage needs.
         Me.RTB_FileTemp.SuspendLayout()
-        Dim hWnd1 As System.IntPtr = Me.RTB_FileTemp.Handle
-        SendMessage(hWnd1, WM_SETREDRAW, 0, Nothing)
+        SendMessage(Me.RTB_FileTemp.Handle, WM_SETREDRAW, 0, Nothing)
         Me.TB_Temp.SuspendLayout()
-        Dim hWnd2 As System.IntPtr = Me.TB_Temp.Handle
-        SendMessage(hWnd2, WM_SETREDRAW, 0, Nothing)
+        SendMessage(Me.TB_Temp.Handle, WM_SETREDRAW, 0, Nothing)
         Me.RTB_Temp.SuspendLayout()
-        Dim hWnd3 As System.IntPtr = Me.RTB_Temp.Handle
-        SendMessage(hWnd3, WM_SETREDRAW, 0, Nothing)
+        SendMessage(Me.RTB_Temp.Handle, WM_SETREDRAW, 0, Nothing)
 
         ' Must run before any settings load, because LoadSettings and SaveSettings reach the
         ' controls through OddsReels and PayOuts.
@@ -426,7 +423,7 @@ Partial Public Class Form1
 
             RTB_Points.LoadFile(filename, RichTextBoxStreamType.PlainText)
             RTB_Points.AppendText(vbLf)
-            Dim someint, someint2, i2, FoundPos, NamePos, DayPos, MonthPos, WeekPos As Integer
+            Dim someint, someint2, FoundPos, NamePos, DayPos, MonthPos, WeekPos As Integer
 
             FoundPos = InStr(1, RTB_Points.Text, "============Round Points===============")
             DayPos = InStr(1, RTB_Points.Text, "============Daily Points===============")
@@ -470,8 +467,7 @@ Partial Public Class Form1
                         someint2 = InStr(NamePos, RTB_Points.Text, vbLf)
                         tb_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, someint2 - NamePos)
 
-                        i2 = CInt(tb_pointsmanual.Text)
-                        myarround2.SetValue(i2, someint)
+                        myarround2.SetValue(CInt(tb_pointsmanual.Text), someint)
                         NamePos = someint2 + 1
                         someint += 1
                     Loop
@@ -493,8 +489,7 @@ Partial Public Class Form1
                         someint2 = InStr(NamePos, RTB_Points.Text, vbLf)
                         tb_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, someint2 - NamePos)
 
-                        i2 = CInt(tb_pointsmanual.Text)
-                        myarrday2.SetValue(i2, someint)
+                        myarrday2.SetValue(CInt(tb_pointsmanual.Text), someint)
 
                         NamePos = someint2 + 1
                         someint += 1
@@ -514,8 +509,7 @@ Partial Public Class Form1
                         someint2 = InStr(NamePos, RTB_Points.Text, vbLf)
                         tb_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, someint2 - NamePos)
 
-                        i2 = CInt(tb_pointsmanual.Text)
-                        myarrmonth2.SetValue(i2, someint)
+                        myarrmonth2.SetValue(CInt(tb_pointsmanual.Text), someint)
                         NamePos = someint2 + 1
                         someint += 1
                     Loop

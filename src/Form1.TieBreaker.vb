@@ -79,7 +79,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button_GetNumbers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_GetNumbers.Click
         If Not DapiIsVZThere() Then MsgBox("VZones is not running") : Exit Sub
-        Dim FString As Object = New String(Char.MinValue, 32678)
+        Dim FString As New String(Char.MinValue, 32678)
         Dim Chat As String = DapiGetText(FString, Len(FString), 5000)
         Dim Start As Integer = Chat.LastIndexOf(vbLf & hostname & ": Tie Breaker between ")
         For Each Line In Split(Chat.Substring(Math.Max(Start, 0)), vbLf)
