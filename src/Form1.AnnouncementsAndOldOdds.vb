@@ -9,13 +9,13 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub MI_SayPlayerSpins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_SayPlayerSpins.Click
         If ListView1.SelectedIndices.Count > 0 Then
-            Dim mypoint As Integer = ListView1.SelectedIndices(0)
+            Dim Row As Integer = ListView1.SelectedIndices(0)
             Dim mystringb As String
             If Button_NextRound.Text = "2nd Spin" Then
-                mystringb = ListView1.Items(mypoint).SubItems(0).Text + "'s 1st Spins were - " + Returnitem(ListView1.Items(mypoint).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(3).Text)
+                mystringb = ListView1.Items(Row).SubItems(0).Text + "'s 1st Spins were - " + Returnitem(ListView1.Items(Row).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(Row).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(Row).SubItems(3).Text)
                 DapiSpeak(mystringb, 5000)
             ElseIf Button_NextRound.Text = "Next Round" Then
-                mystringb = ListView1.Items(mypoint).SubItems(0).Text + "'s Last Spins were - " + Returnitem(ListView1.Items(mypoint).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(3).Text)
+                mystringb = ListView1.Items(Row).SubItems(0).Text + "'s Last Spins were - " + Returnitem(ListView1.Items(Row).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(Row).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(Row).SubItems(3).Text)
                 DapiSpeak(mystringb, 5000)
             Else
                 MsgBox("No Spin Data to Say")
@@ -26,16 +26,16 @@ Partial Public Class Form1
     Private Sub MI_ESPSpinText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_ESPSpinText.Click
         If ListView1.SelectedIndices.Count > 0 Then
 
-            Dim mypoint As Integer = ListView1.SelectedIndices(0)
+            Dim Row As Integer = ListView1.SelectedIndices(0)
             Dim mystringa As String
             Dim mystringb As String
             If Button_NextRound.Text = "2nd Spin" Then
-                mystringa = ListView1.Items(mypoint).SubItems(0).Text
-                mystringb = "Your 1st Spins were - " + Returnitem(ListView1.Items(mypoint).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(3).Text)
+                mystringa = ListView1.Items(Row).SubItems(0).Text
+                mystringb = "Your 1st Spins were - " + Returnitem(ListView1.Items(Row).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(Row).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(Row).SubItems(3).Text)
                 DapiESP(mystringa, mystringb, 5000)
             ElseIf Button_NextRound.Text = "Next Round" Then
-                mystringa = ListView1.Items(mypoint).SubItems(0).Text
-                mystringb = "Your Last Spins were - " + Returnitem(ListView1.Items(mypoint).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(mypoint).SubItems(3).Text)
+                mystringa = ListView1.Items(Row).SubItems(0).Text
+                mystringb = "Your Last Spins were - " + Returnitem(ListView1.Items(Row).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(Row).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(Row).SubItems(3).Text)
                 DapiESP(mystringa, mystringb, 5000)
             Else
                 MsgBox("No Spin Data to Say")
@@ -62,9 +62,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button_Saytriples_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Saytriples.Click
         Enabled = False
-        Dim checkwines As Boolean = True
+        Dim NoWinners As Boolean = True
         ' The timer starts before the announcement is sent, so sending time counts toward the
-        ' intervaL gap between chat lines.
+        ' interval gap between chat lines.
         startimer7 = Now
         Dim mypause As TimeSpan
         Dim i As Integer
@@ -74,28 +74,28 @@ Partial Public Class Form1
         endtimer6 = Now
         mypause = endtimer6.Subtract(startimer7)
 
-        While mypause.TotalMilliseconds < intervaL
+        While mypause.TotalMilliseconds < interval
             endtimer6 = Now
             mypause = endtimer6.Subtract(startimer7)
         End While
 
         For i = 0 To ListView1.Items.Count - 1
-            ' Column 5 holds "Triple" for a triple. checkwines stays True only when no row
+            ' Column 5 holds "Triple" for a triple. NoWinners stays True only when no row
             ' matched.
             If ListView1.Items(i).SubItems(5).Text = "Triple" Then
-                checkwines = False
+                NoWinners = False
                 startimer7 = Now
                 mystring = ListView1.Items(i).SubItems(0).Text + " - " + Returnitem(ListView1.Items(i).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(i).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(i).SubItems(3).Text)
                 DapiSpeak(mystring, 5000)
                 endtimer6 = Now
                 mypause = endtimer6.Subtract(startimer7)
-                While mypause.TotalMilliseconds < intervaL
+                While mypause.TotalMilliseconds < interval
                     endtimer6 = Now
                     mypause = endtimer6.Subtract(startimer7)
                 End While
             End If
         Next
-        If checkwines = True Then
+        If NoWinners = True Then
             mystring = "No one got a triple this spin"
             DapiSpeak(mystring, 5000)
         Else
@@ -107,7 +107,7 @@ Partial Public Class Form1
 
     Private Sub Button_AllGood_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_AllGood.Click
         Enabled = False
-        Dim checkwines As Boolean = True
+        Dim NoWinners As Boolean = True
         startimer11 = Now
         Dim mypause As TimeSpan
         Dim i As Integer
@@ -117,7 +117,7 @@ Partial Public Class Form1
         endtimer10 = Now
         mypause = endtimer10.Subtract(startimer11)
 
-        While mypause.TotalMilliseconds < intervaL
+        While mypause.TotalMilliseconds < interval
             endtimer10 = Now
             mypause = endtimer10.Subtract(startimer11)
         End While
@@ -125,19 +125,19 @@ Partial Public Class Form1
         For i = 0 To ListView1.Items.Count - 1
             ' Any text in column 5 counts as a scoring spin, triples included.
             If ListView1.Items(i).SubItems(5).Text <> "" Then
-                checkwines = False
+                NoWinners = False
                 startimer11 = Now
                 mystring = ListView1.Items(i).SubItems(0).Text + " - " + Returnitem(ListView1.Items(i).SubItems(1).Text) + " , " + Returnitem(ListView1.Items(i).SubItems(2).Text) + " , " + Returnitem(ListView1.Items(i).SubItems(3).Text)
                 DapiSpeak(mystring, 5000)
                 endtimer10 = Now
                 mypause = endtimer10.Subtract(startimer11)
-                While mypause.TotalMilliseconds < intervaL
+                While mypause.TotalMilliseconds < interval
                     endtimer10 = Now
                     mypause = endtimer10.Subtract(startimer11)
                 End While
             End If
         Next
-        If checkwines = True Then
+        If NoWinners = True Then
             mystring = "No one scored this Spin"
             DapiSpeak(mystring, 5000)
         Else
@@ -156,44 +156,44 @@ Partial Public Class Form1
         ' which stays inside Chr's 0-255 range.
         randomparta = randObj.Next(65, 230)
 
-        Dim myenctyptedtext As String = ""
+        Dim myencryptedtext As String = ""
 
-        myenctyptedtext = Chr(randObj.Next(0, 14) + randomparta)
-        myenctyptedtext = myenctyptedtext + Chr(randObj.Next(0, 14) + randomparta)
-        myenctyptedtext = myenctyptedtext + Chr(randObj.Next(0, 14) + randomparta)
-        myenctyptedtext = myenctyptedtext + Chr(randObj.Next(0, 14) + randomparta)
+        myencryptedtext = Chr(randObj.Next(0, 14) + randomparta)
+        myencryptedtext = myencryptedtext + Chr(randObj.Next(0, 14) + randomparta)
+        myencryptedtext = myencryptedtext + Chr(randObj.Next(0, 14) + randomparta)
+        myencryptedtext = myencryptedtext + Chr(randObj.Next(0, 14) + randomparta)
 
         ' Positions 1-4 and 9-12 are padding. Position 5 is the base plus 3, and positions 6-8 are
         ' the reels plus the base. For example, base 100 with reels 4, 7, 9 gives codes 104, 107,
         ' 109.
-        myenctyptedtext = myenctyptedtext + Chr(3 + randomparta)
-        myenctyptedtext = myenctyptedtext + Chr(r1 + randomparta)
-        myenctyptedtext = myenctyptedtext + Chr(r2 + randomparta)
-        myenctyptedtext = myenctyptedtext + Chr(r3 + randomparta)
-        myenctyptedtext = myenctyptedtext + Chr(randObj.Next(0, 14) + randomparta)
-        myenctyptedtext = myenctyptedtext + Chr(randObj.Next(0, 14) + randomparta)
-        myenctyptedtext = myenctyptedtext + Chr(randObj.Next(0, 14) + randomparta)
-        myenctyptedtext = myenctyptedtext + Chr(randObj.Next(0, 14) + randomparta)
+        myencryptedtext = myencryptedtext + Chr(3 + randomparta)
+        myencryptedtext = myencryptedtext + Chr(r1 + randomparta)
+        myencryptedtext = myencryptedtext + Chr(r2 + randomparta)
+        myencryptedtext = myencryptedtext + Chr(r3 + randomparta)
+        myencryptedtext = myencryptedtext + Chr(randObj.Next(0, 14) + randomparta)
+        myencryptedtext = myencryptedtext + Chr(randObj.Next(0, 14) + randomparta)
+        myencryptedtext = myencryptedtext + Chr(randObj.Next(0, 14) + randomparta)
+        myencryptedtext = myencryptedtext + Chr(randObj.Next(0, 14) + randomparta)
 
 
         ' These swaps run after all 12 characters are built and change some characters before
         ' sending.
-        myenctyptedtext = Replace(myenctyptedtext, "°", "!")
-        myenctyptedtext = Replace(myenctyptedtext, "±", "+")
-        myenctyptedtext = Replace(myenctyptedtext, "²", "#")
-        myenctyptedtext = Replace(myenctyptedtext, "³", "$")
-        myenctyptedtext = Replace(myenctyptedtext, "´", "%")
-        myenctyptedtext = Replace(myenctyptedtext, "µ", "&")
-        myenctyptedtext = Replace(myenctyptedtext, "¶", "'")
-        myenctyptedtext = Replace(myenctyptedtext, "·", "(")
-        myenctyptedtext = Replace(myenctyptedtext, "¸", ")")
-        myenctyptedtext = Replace(myenctyptedtext, "¹", "*")
+        myencryptedtext = Replace(myencryptedtext, "°", "!")
+        myencryptedtext = Replace(myencryptedtext, "±", "+")
+        myencryptedtext = Replace(myencryptedtext, "²", "#")
+        myencryptedtext = Replace(myencryptedtext, "³", "$")
+        myencryptedtext = Replace(myencryptedtext, "´", "%")
+        myencryptedtext = Replace(myencryptedtext, "µ", "&")
+        myencryptedtext = Replace(myencryptedtext, "¶", "'")
+        myencryptedtext = Replace(myencryptedtext, "·", "(")
+        myencryptedtext = Replace(myencryptedtext, "¸", ")")
+        myencryptedtext = Replace(myencryptedtext, "¹", "*")
         Dim mystring As String
         If FirstSpin = True Then
-            mystring = "FirstSpin:" + myenctyptedtext + ":" + Points.ToString
+            mystring = "FirstSpin:" + myencryptedtext + ":" + Points.ToString
             DapiESP(Aviename, mystring, 5000)
         Else
-            mystring = "LastSpin:" + myenctyptedtext + ":" + Points.ToString
+            mystring = "LastSpin:" + myencryptedtext + ":" + Points.ToString
             DapiESP(Aviename, mystring, 5000)
         End If
     End Function
@@ -237,7 +237,7 @@ Partial Public Class Form1
 
         endtimer7 = Now
         mypause = endtimer7.Subtract(startimer8)
-        While mypause.TotalMilliseconds < intervaL
+        While mypause.TotalMilliseconds < interval
             endtimer7 = Now
             mypause = endtimer7.Subtract(startimer8)
         End While
@@ -247,7 +247,7 @@ Partial Public Class Form1
             DapiSpeak(ListView1.Items(i).SubItems(0).Text, 5000)
             endtimer7 = Now
             mypause = endtimer7.Subtract(startimer8)
-            While mypause.TotalMilliseconds < intervaL
+            While mypause.TotalMilliseconds < interval
                 endtimer7 = Now
                 mypause = endtimer7.Subtract(startimer8)
             End While
@@ -262,7 +262,6 @@ Partial Public Class Form1
 
     Private Sub MI_SayAllSpins_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_SayAllSpins.Click
         Enabled = False
-        Dim checkwines As Boolean = True
         If ListView1.Items.Count > 0 Then
             startimer9 = Now
             Dim mypause As TimeSpan
@@ -273,7 +272,7 @@ Partial Public Class Form1
             endtimer8 = Now
             mypause = endtimer8.Subtract(startimer9)
 
-            While mypause.TotalMilliseconds < intervaL
+            While mypause.TotalMilliseconds < interval
                 endtimer8 = Now
                 mypause = endtimer8.Subtract(startimer9)
             End While
@@ -286,7 +285,7 @@ Partial Public Class Form1
                     DapiSpeak(mystring, 5000)
                     endtimer8 = Now
                     mypause = endtimer8.Subtract(startimer9)
-                    While mypause.TotalMilliseconds < intervaL
+                    While mypause.TotalMilliseconds < interval
                         endtimer8 = Now
                         mypause = endtimer8.Subtract(startimer9)
                     End While
@@ -335,11 +334,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button_SayRoundPoints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_SayRoundPoints.Click
-        Say_roundpoints()
+        say_roundpoints()
     End Sub
 
     Private Sub Button_GameTotal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_GameTotal.Click
-        Say_daypoints()
+        say_daypoints()
     End Sub
 
     Private Sub MI_Reset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_Reset.Click
@@ -366,7 +365,7 @@ Partial Public Class Form1
             ReSort_Points()
             endtimer9 = Now
             mypause = endtimer9.Subtract(startimer11)
-            ' Fixed 1-second gap after the reset announcement. The later gaps use intervaL.
+            ' Fixed 1-second gap after the reset announcement. The later gaps use interval.
             While mypause.TotalMilliseconds < 1000
                 endtimer9 = Now
                 mypause = endtimer9.Subtract(startimer11)
@@ -376,7 +375,7 @@ Partial Public Class Form1
             DapiSpeak(mystring, 5000)
             endtimer9 = Now
             mypause = endtimer9.Subtract(startimer11)
-            While mypause.TotalMilliseconds < intervaL
+            While mypause.TotalMilliseconds < interval
                 endtimer9 = Now
                 mypause = endtimer9.Subtract(startimer11)
             End While
@@ -385,7 +384,7 @@ Partial Public Class Form1
             DapiSpeak(mystring, 5000)
             endtimer9 = Now
             mypause = endtimer9.Subtract(startimer11)
-            While mypause.TotalMilliseconds < intervaL
+            While mypause.TotalMilliseconds < interval
                 endtimer9 = Now
                 mypause = endtimer9.Subtract(startimer11)
             End While

@@ -10,13 +10,13 @@ Partial Public Class Form1
         Me.Group_regular = New System.Windows.Forms.GroupBox
         Me.Button_pointsWBW = New System.Windows.Forms.Button
         Me.button_movepoints = New System.Windows.Forms.Button
-        Me.tb_pointsmanual = New System.Windows.Forms.TextBox
+        Me.TB_pointsmanual = New System.Windows.Forms.TextBox
         Me.NUD_pointschange = New System.Windows.Forms.NumericUpDown
         Me.Button_pointsround = New System.Windows.Forms.Button
-        Me.rtb_pointsround = New System.Windows.Forms.RichTextBox
+        Me.RTB_pointsround = New System.Windows.Forms.RichTextBox
         Me.Button_pointsday = New System.Windows.Forms.Button
         Me.Button_pointsmonth = New System.Windows.Forms.Button
-        Me.rtb_pointsday = New System.Windows.Forms.RichTextBox
+        Me.RTB_pointsday = New System.Windows.Forms.RichTextBox
         Me.Button_saypoints = New System.Windows.Forms.Button
         Me.CM_ListTop = New System.Windows.Forms.ContextMenu
         Me.MI_ListTopPlayers = New System.Windows.Forms.MenuItem
@@ -29,7 +29,7 @@ Partial Public Class Form1
         Me.Button_addpoints = New System.Windows.Forms.Button
         Me.Button_Loadpoints = New System.Windows.Forms.Button
         Me.Button_savepoints = New System.Windows.Forms.Button
-        Me.rtb_pointsmonth = New System.Windows.Forms.RichTextBox
+        Me.RTB_pointsmonth = New System.Windows.Forms.RichTextBox
         Me.RTB_weekbyweek = New System.Windows.Forms.RichTextBox
         Me.RTB_Points = New System.Windows.Forms.RichTextBox
         Me.GroupBox_Macro = New System.Windows.Forms.GroupBox
@@ -327,13 +327,13 @@ Partial Public Class Form1
         '
         Me.Group_regular.Controls.Add(Me.Button_pointsWBW)
         Me.Group_regular.Controls.Add(Me.button_movepoints)
-        Me.Group_regular.Controls.Add(Me.tb_pointsmanual)
+        Me.Group_regular.Controls.Add(Me.TB_pointsmanual)
         Me.Group_regular.Controls.Add(Me.NUD_pointschange)
         Me.Group_regular.Controls.Add(Me.Button_pointsround)
-        Me.Group_regular.Controls.Add(Me.rtb_pointsround)
+        Me.Group_regular.Controls.Add(Me.RTB_pointsround)
         Me.Group_regular.Controls.Add(Me.Button_pointsday)
         Me.Group_regular.Controls.Add(Me.Button_pointsmonth)
-        Me.Group_regular.Controls.Add(Me.rtb_pointsday)
+        Me.Group_regular.Controls.Add(Me.RTB_pointsday)
         Me.Group_regular.Controls.Add(Me.Button_saypoints)
         Me.Group_regular.Controls.Add(Me.CB_Pointsround)
         Me.Group_regular.Controls.Add(Me.CB_Pointsday)
@@ -343,7 +343,7 @@ Partial Public Class Form1
         Me.Group_regular.Controls.Add(Me.Button_addpoints)
         Me.Group_regular.Controls.Add(Me.Button_Loadpoints)
         Me.Group_regular.Controls.Add(Me.Button_savepoints)
-        Me.Group_regular.Controls.Add(Me.rtb_pointsmonth)
+        Me.Group_regular.Controls.Add(Me.RTB_pointsmonth)
         Me.Group_regular.Controls.Add(Me.RTB_weekbyweek)
         Me.Group_regular.Controls.Add(Me.RTB_Points)
         Me.Group_regular.Location = New System.Drawing.Point(248, 0)
@@ -370,13 +370,13 @@ Partial Public Class Form1
         Me.button_movepoints.Size = New System.Drawing.Size(80, 24)
         Me.button_movepoints.TabIndex = 7
         '
-        'tb_pointsmanual
+        'TB_pointsmanual
         '
-        Me.tb_pointsmanual.Location = New System.Drawing.Point(8, 204)
-        Me.tb_pointsmanual.Name = "tb_pointsmanual"
-        Me.tb_pointsmanual.Size = New System.Drawing.Size(104, 20)
-        Me.tb_pointsmanual.TabIndex = 6
-        Me.tb_pointsmanual.Text = "ManualAdd"
+        Me.TB_pointsmanual.Location = New System.Drawing.Point(8, 204)
+        Me.TB_pointsmanual.Name = "TB_pointsmanual"
+        Me.TB_pointsmanual.Size = New System.Drawing.Size(104, 20)
+        Me.TB_pointsmanual.TabIndex = 6
+        Me.TB_pointsmanual.Text = "ManualAdd"
         '
         'NUD_pointschange
         '
@@ -396,14 +396,14 @@ Partial Public Class Form1
         Me.Button_pointsround.TabIndex = 3
         Me.Button_pointsround.Text = "Round"
         '
-        'rtb_pointsround
+        'RTB_pointsround
         '
-        Me.rtb_pointsround.Location = New System.Drawing.Point(8, 16)
-        Me.rtb_pointsround.Name = "rtb_pointsround"
-        Me.rtb_pointsround.ReadOnly = True
-        Me.rtb_pointsround.Size = New System.Drawing.Size(144, 96)
-        Me.rtb_pointsround.TabIndex = 0
-        Me.rtb_pointsround.Text = ""
+        Me.RTB_pointsround.Location = New System.Drawing.Point(8, 16)
+        Me.RTB_pointsround.Name = "RTB_pointsround"
+        Me.RTB_pointsround.ReadOnly = True
+        Me.RTB_pointsround.Size = New System.Drawing.Size(144, 96)
+        Me.RTB_pointsround.TabIndex = 0
+        Me.RTB_pointsround.Text = ""
         '
         'Button_pointsday
         '
@@ -423,14 +423,14 @@ Partial Public Class Form1
         Me.Button_pointsmonth.TabIndex = 3
         Me.Button_pointsmonth.Text = "Month"
         '
-        'rtb_pointsday
+        'RTB_pointsday
         '
-        Me.rtb_pointsday.Location = New System.Drawing.Point(8, 16)
-        Me.rtb_pointsday.Name = "rtb_pointsday"
-        Me.rtb_pointsday.ReadOnly = True
-        Me.rtb_pointsday.Size = New System.Drawing.Size(144, 96)
-        Me.rtb_pointsday.TabIndex = 1
-        Me.rtb_pointsday.Text = ""
+        Me.RTB_pointsday.Location = New System.Drawing.Point(8, 16)
+        Me.RTB_pointsday.Name = "RTB_pointsday"
+        Me.RTB_pointsday.ReadOnly = True
+        Me.RTB_pointsday.Size = New System.Drawing.Size(144, 96)
+        Me.RTB_pointsday.TabIndex = 1
+        Me.RTB_pointsday.Text = ""
         '
         'Button_saypoints
         '
@@ -521,14 +521,14 @@ Partial Public Class Form1
         Me.Button_savepoints.TabIndex = 3
         Me.Button_savepoints.Text = "Save Points"
         '
-        'rtb_pointsmonth
+        'RTB_pointsmonth
         '
-        Me.rtb_pointsmonth.Location = New System.Drawing.Point(8, 16)
-        Me.rtb_pointsmonth.Name = "rtb_pointsmonth"
-        Me.rtb_pointsmonth.ReadOnly = True
-        Me.rtb_pointsmonth.Size = New System.Drawing.Size(144, 96)
-        Me.rtb_pointsmonth.TabIndex = 2
-        Me.rtb_pointsmonth.Text = ""
+        Me.RTB_pointsmonth.Location = New System.Drawing.Point(8, 16)
+        Me.RTB_pointsmonth.Name = "RTB_pointsmonth"
+        Me.RTB_pointsmonth.ReadOnly = True
+        Me.RTB_pointsmonth.Size = New System.Drawing.Size(144, 96)
+        Me.RTB_pointsmonth.TabIndex = 2
+        Me.RTB_pointsmonth.Text = ""
         '
         'RTB_weekbyweek
         '

@@ -11,11 +11,11 @@ Partial Public Class Form1
         Dim x, aa, value, value2 As Integer
 
         For x = 0 To myarround.Length - 1
-            tb_pointsmanual.Clear()
+            TB_pointsmanual.Clear()
             ' Going through the text box turns a Nothing slot into "", so empty slots are skipped.
-            tb_pointsmanual.Text = myarround.GetValue(x)
-            If (tb_pointsmanual.Text = "") Then Continue For
-            aa = Array.IndexOf(myarrday, tb_pointsmanual.Text)
+            TB_pointsmanual.Text = myarround.GetValue(x)
+            If (TB_pointsmanual.Text = "") Then Continue For
+            aa = Array.IndexOf(myarrday, TB_pointsmanual.Text)
             If (aa > -1) Then
                 value = myarround2.GetValue(x)
                 value2 = myarrday2.GetValue(aa)
@@ -24,12 +24,12 @@ Partial Public Class Form1
             Else 'add points 
                 ' The day arrays need a free Nothing slot for each new name.
                 aa = Array.IndexOf(myarrday, Nothing)
-                myarrday.SetValue(tb_pointsmanual.Text, aa)
+                myarrday.SetValue(TB_pointsmanual.Text, aa)
                 value = myarround2.GetValue(x)
                 myarrday2.SetValue(value, aa)
             End If
         Next
-        tb_pointsmanual.Clear()
+        TB_pointsmanual.Clear()
         ReSort_Points()
         Return Nothing
     End Function
@@ -46,22 +46,22 @@ Partial Public Class Form1
         If MsgBox("Are You Sure you want to Move the Points to the Monthly Total ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
             'Save Day By Day info to Week by Week richtextbox
-            If rtb_pointsday.TextLength > 3 Then
+            If RTB_pointsday.TextLength > 3 Then
                 d = Now
                 RTB_weekbyweek.AppendText("=========Week by Week Points============")
                 RTB_weekbyweek.AppendText(Chr(13) & Chr(10))
                 RTB_weekbyweek.AppendText("====== Added on " & CStr(d) & " ======")
                 RTB_weekbyweek.AppendText(Chr(13) & Chr(10))
-                RTB_weekbyweek.AppendText(rtb_pointsday.Text)
+                RTB_weekbyweek.AppendText(RTB_pointsday.Text)
             End If
 
             'Do it
             Dim x, aa, value, value2 As Integer
             For x = 0 To myarrday.Length - 1
-                tb_pointsmanual.Clear()
-                tb_pointsmanual.Text = myarrday.GetValue(x)
-                If (tb_pointsmanual.Text = "") Then Continue For
-                aa = Array.IndexOf(myarrmonth, tb_pointsmanual.Text)
+                TB_pointsmanual.Clear()
+                TB_pointsmanual.Text = myarrday.GetValue(x)
+                If (TB_pointsmanual.Text = "") Then Continue For
+                aa = Array.IndexOf(myarrmonth, TB_pointsmanual.Text)
                 If (aa > -1) Then
                     value = myarrday2.GetValue(x)
                     value2 = myarrmonth2.GetValue(aa)
@@ -69,12 +69,12 @@ Partial Public Class Form1
                     myarrmonth2.SetValue(value, aa)
                 Else 'add points 
                     aa = Array.IndexOf(myarrmonth, Nothing)
-                    myarrmonth.SetValue(tb_pointsmanual.Text, aa)
+                    myarrmonth.SetValue(TB_pointsmanual.Text, aa)
                     value = myarrday2.GetValue(x)
                     myarrmonth2.SetValue(value, aa)
                 End If
             Next
-            tb_pointsmanual.Clear()
+            TB_pointsmanual.Clear()
             ' Clearing must come after the merge loop, or the day points would be lost.
             Array.Clear(myarrday, 0, myarrday.Length)
             Array.Clear(myarrday2, 0, myarrday2.Length)
@@ -403,7 +403,7 @@ Partial Public Class Form1
     ''' Draws a random player from ListView1 who is not yet in AlreadyWon. The winner gets a DapiESP
     ''' message and is then announced.
     ''' </summary>
-    Private Sub Button_DP_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_DP.Click
+    Private Sub Button_DP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_DP.Click
         Static t1, t2 As Date
         Button_DP.Enabled = False
 
@@ -412,7 +412,7 @@ Partial Public Class Form1
         Else
 
             Dim rndNumber As New Random()
-            Dim x, count, fake As Integer
+            Dim x, count, Row As Integer
 
             'First Check that everyone has not been called
             x = 0
@@ -460,14 +460,14 @@ Partial Public Class Form1
 
                 count = 0
                 'reset because we do know we can call someone !
-                fake = -1 'put -1 in this because code needs to start from that number !
+                Row = -1 'put -1 in this because code needs to start from that number !
                 ' Walks the list round and round and stops on the x-th player not in AlreadyWon.
                 ' Example: with 3 such players and x = 7, it wraps twice and stops on the first of
                 ' them. The check above makes sure at least one exists, so the walk ends.
                 Do While count < x
-                    fake = fake + 1
-                    If fake >= ListView1.Items.Count Then fake = 0 'reset to zero, dont do above code ! as Delay does better randomizing
-                    If Array.IndexOf(AlreadyWon, ListView1.Items.Item(fake).SubItems(0).Text) = -1 Then
+                    Row = Row + 1
+                    If Row >= ListView1.Items.Count Then Row = 0 'reset to zero, dont do above code ! as Delay does better randomizing
+                    If Array.IndexOf(AlreadyWon, ListView1.Items.Item(Row).SubItems(0).Text) = -1 Then
                         count = count + 1
                     End If
                 Loop
@@ -481,8 +481,8 @@ Partial Public Class Form1
 
                 ' AlreadyWon needs a free Nothing slot for every winner until it is reset.
                 x = Array.IndexOf(AlreadyWon, Nothing)
-                AlreadyWon.SetValue(ListView1.Items.Item(fake).SubItems(0).Text, x)
-                thistext = ListView1.Items.Item(fake).SubItems(0).Text
+                AlreadyWon.SetValue(ListView1.Items.Item(Row).SubItems(0).Text, x)
+                thistext = ListView1.Items.Item(Row).SubItems(0).Text
                 Dim drawnmessage As String
 
                 'get over above array problem a different way!
@@ -490,7 +490,7 @@ Partial Public Class Form1
 
                 DapiESP(thistext, drawnmessage, 5000)
 
-                drawnmessage = "The Winner Is - " + ListView1.Items.Item(fake).SubItems(0).Text 'get over above array problem a different way!
+                drawnmessage = "The Winner Is - " + ListView1.Items.Item(Row).SubItems(0).Text 'get over above array problem a different way!
                 DapiSpeak(drawnmessage, 5000)
 
             End If
@@ -502,7 +502,7 @@ Partial Public Class Form1
 
     Private Sub MI_AllDPs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_AllDPs.Click
         Static t1, t2 As Date
-        Dim x, count, added, fake As Integer
+        Dim x, count, added, Slot As Integer
         Dim stest As TimeSpan
         count = 0
         added = 0
@@ -527,11 +527,11 @@ Partial Public Class Form1
             thistext = " * The following have won a DP this hour * "
             DapiSpeak(thistext, 5000)
 
-            fake = 0
-            Do While fake <= AlreadyWon.Length - 1
-                If AlreadyWon.GetValue(fake) <> Nothing Then
+            Slot = 0
+            Do While Slot <= AlreadyWon.Length - 1
+                If AlreadyWon.GetValue(Slot) <> Nothing Then
                     t1 = Now
-                    thistext = AlreadyWon.GetValue(fake).ToString
+                    thistext = AlreadyWon.GetValue(Slot).ToString
                     DapiSpeak(thistext, 5000)
                     t2 = Now
                     stest = t2.Subtract(t1)
@@ -541,7 +541,7 @@ Partial Public Class Form1
                     Loop
 
                 End If
-                fake = fake + 1
+                Slot = Slot + 1
             Loop
             thistext = " * End of List * "
             DapiSpeak(thistext, 5000)
@@ -555,7 +555,7 @@ Partial Public Class Form1
     ''' Returns True only once the host name is found, and every other path returns Nothing. On
     ''' failure the start controls are enabled again.
     ''' </summary>
-    Private Function Start(ByVal Recoving As Boolean)
+    Private Function Start(ByVal Recovering As Boolean)
         Static t1, t2 As Date
         MI_Start.Enabled = False
         MI_Recover.Enabled = False
@@ -572,9 +572,9 @@ Partial Public Class Form1
 
 
         Dim thistext As String
-        Dim fake As Integer
+        Dim GaveUp As Integer
         Dim tl As TimeSpan
-        fake = 0
+        GaveUp = 0
 
         'added for new hosts card !
         t1 = Now
@@ -601,27 +601,27 @@ Partial Public Class Form1
 
         t2 = Now
         tl = t2.Subtract(t1)
-        Dim fakestr As New String(ChrW(0), 32678)
+        Dim Buffer As New String(ChrW(0), 32678)
         ' Polls the chat text for up to 10 seconds from t1, and only while hostname is still
         ' "Unknown". If the name is already known, the search is skipped and the game starts.
-        Do While hostname = "Unknown" And fake = 0 And tl.TotalSeconds < 10
+        Do While hostname = "Unknown" And GaveUp = 0 And tl.TotalSeconds < 10
             RTB_Temp.Clear()
-            RTB_Temp.Text = DapiGetText(fakestr, Len(fakestr), 5000)
+            RTB_Temp.Text = DapiGetText(Buffer, Len(Buffer), 5000)
             ' Waits for at least 5 chars of chat text. It gives up if DapiIsVZThere fails or 10
             ' seconds pass.
-            Do While RTB_Temp.TextLength < 5 And fake = 0
+            Do While RTB_Temp.TextLength < 5 And GaveUp = 0
                 If Not DapiIsVZThere() Then
                     MsgBox("VZones is not running")
-                    fake = 1
+                    GaveUp = 1
                 Else
-                    RTB_Temp.Text = DapiGetText(fakestr, Len(fakestr), 5000)
+                    RTB_Temp.Text = DapiGetText(Buffer, Len(Buffer), 5000)
                 End If
                 t2 = Now
                 tl = t2.Subtract(t1)
-                If tl.TotalSeconds > 10 Then fake = 1
+                If tl.TotalSeconds > 10 Then GaveUp = 1
             Loop
 
-            If fake = 0 Then
+            If GaveUp = 0 Then
                 Dim nextline As Integer
                 Dim firstline As Integer
                 Dim namendofline As Integer
@@ -662,7 +662,7 @@ Partial Public Class Form1
         Loop
 
 
-        If fake = 0 And hostname <> "Unknown" Then
+        If GaveUp = 0 And hostname <> "Unknown" Then
             Button_TieBreaker.Enabled = True 'own Tie breaker button
             Button_DP.Enabled = True
             Button_GetRegs.Enabled = True
@@ -680,7 +680,7 @@ Partial Public Class Form1
             MI_Recover.Visible = False
 
             ' When recovering, the current round is kept; otherwise round 1 starts.
-            If Recoving = False Then
+            If Recovering = False Then
                 StartNextRound() 'Start from round1
             End If
             MI_Reset.Enabled = True

@@ -589,7 +589,7 @@ Partial Public Class Form1
     ''' leaves both lists untouched.
     ''' </summary>
     Private Function round_to_day()
-        Dim lisa2 As Integer
+        Dim DayIndex As Integer
         Dim good As MsgBoxResult
         Dim point As Integer
         Dim playerpoints As Integer
@@ -597,31 +597,31 @@ Partial Public Class Form1
         good = MsgBox("Are You Sure you want to Move the Points to the Daily Total ?", MsgBoxStyle.YesNo)
         If good = MsgBoxResult.Yes Then
 
-            For lisa = 0 To myarround.Length - 1
+            For RoundIndex = 0 To myarround.Length - 1
                 TB_pointsmanual.Clear()
-                TB_pointsmanual.Text = CStr(myarround.GetValue(lisa))
+                TB_pointsmanual.Text = CStr(myarround.GetValue(RoundIndex))
                 If Not TB_pointsmanual.Text = "" Then
                     ' Round names are matched to day names on the exact string.
-                    lisa2 = Array.IndexOf(myarrday, TB_pointsmanual.Text)
-                    If lisa2 > -1 Then
+                    DayIndex = Array.IndexOf(myarrday, TB_pointsmanual.Text)
+                    If DayIndex > -1 Then
                         ' A player already in the day list gets the round points added: 10 for the
                         ' day plus 5 in the round gives 15.
-                        point = CInt(myarround2.GetValue(lisa))
+                        point = CInt(myarround2.GetValue(RoundIndex))
 
-                        playerpoints = CInt(myarrday2.GetValue(lisa2))
+                        playerpoints = CInt(myarrday2.GetValue(DayIndex))
 
                         point = point + playerpoints
-                        myarrday2.SetValue(point, lisa2)
+                        myarrday2.SetValue(point, DayIndex)
 
-                    Else 'lisa2 > -1
+                    Else 'DayIndex > -1
                         ' A player new to the day takes the first empty day slot, with the round
                         ' points as the starting total.
-                        lisa2 = Array.IndexOf(myarrday, Nothing)
+                        DayIndex = Array.IndexOf(myarrday, Nothing)
 
-                        myarrday.SetValue(TB_pointsmanual.Text, lisa2)
+                        myarrday.SetValue(TB_pointsmanual.Text, DayIndex)
 
-                        point = CInt(myarround2.GetValue(lisa))
-                        myarrday2.SetValue(point, lisa2)
+                        point = CInt(myarround2.GetValue(RoundIndex))
+                        myarrday2.SetValue(point, DayIndex)
 
                     End If
                 End If

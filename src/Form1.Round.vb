@@ -441,7 +441,7 @@ Partial Public Class Form1
 
     Private Function GetHolds()
         Dim CurrentName As String
-        Dim CCC As Integer
+        Dim Row As Integer
         Dim R1 As String
         Dim R2 As String
         Dim R3 As String
@@ -479,16 +479,16 @@ Partial Public Class Form1
                         ESPString = Mid(RTB_Temp.Text, foundE + 2, LoopCounter - foundE - 2)
                         If ESPString.Length = 12 Then
                             If LCase(Mid(ESPString, 1, 7)) = "i hold " Then
-                                CCC = AvieIndex(CurrentName)
+                                Row = AvieIndex(CurrentName)
                                 R1 = Mid(ESPString, 8, 1)
                                 R2 = Mid(ESPString, 10, 1)
                                 R3 = Mid(ESPString, 12, 1)
 
-                                If CCC > -1 Then
+                                If Row > -1 Then
                                     ' A hold with any flag other than 0 or 1 is ignored, as is one
                                     ' from an unlisted name. Later valid holds overwrite earlier
                                     ' ones because the scan moves forward.
-                                    If (R1 = "1" Or R1 = "0") And (R2 = "1" Or R2 = "0") And (R3 = "1" Or R3 = "0") Then ListView1.Items(CCC).SubItems(4).Text = R1 & R2 & R3
+                                    If (R1 = "1" Or R1 = "0") And (R2 = "1" Or R2 = "0") And (R3 = "1" Or R3 = "0") Then ListView1.Items(Row).SubItems(4).Text = R1 & R2 & R3
                                 End If
                             End If
                         End If
@@ -529,39 +529,39 @@ Partial Public Class Form1
 
     Private Sub Button_CheckHolds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_CheckHolds.Click
         Button_CheckHolds.Enabled = False
-        Dim cap As Boolean = True
+        Dim AllIn As Boolean = True
         ' The holds are re-read first so the empty-holds test below uses current chat text.
         GetHolds()
         z = Now
-        Dim alles As TimeSpan
+        Dim MySpan As TimeSpan
         Dim Counter As Integer
         DapiSpeak("Checking everyone has send in their Holds", 5000)
         be = Now
-        alles = be.Subtract(z)
+        MySpan = be.Subtract(z)
 
-        While (alles.TotalMilliseconds < interval)
+        While (MySpan.TotalMilliseconds < interval)
             be = Now
-            alles = be.Subtract(z)
+            MySpan = be.Subtract(z)
         End While
 
         ' Each player without holds is named aloud. Button_NextRound is enabled only when nobody
         ' is missing.
         For Counter = 0 To ListView1.Items.Count - 1
             If ListView1.Items(Counter).SubItems(4).Text = "" Then
-                cap = False
+                AllIn = False
                 z = Now
                 DapiSpeak(ListView1.Items(Counter).SubItems(0).Text, 5000)
                 be = Now
-                alles = be.Subtract(z)
+                MySpan = be.Subtract(z)
 
-                While (alles.TotalMilliseconds < interval)
+                While (MySpan.TotalMilliseconds < interval)
                     be = Now
-                    alles = be.Subtract(z)
+                    MySpan = be.Subtract(z)
                 End While
             End If
         Next
 
-        If cap = True Then
+        If AllIn = True Then
             DapiSpeak("All Ok", 5000)
             Button_NextRound.Enabled = True
         Else
@@ -705,24 +705,24 @@ Partial Public Class Form1
     End Sub
 
     Private Sub MI_ESPNoneHolders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MI_ESPNoneHolders.Click
-        Dim cap As Boolean = True
+        Dim AllIn As Boolean = True
         Dim Counter As Integer
         For Counter = 0 To ListView1.Items.Count - 1
             If ListView1.Items(Counter).SubItems(4).Text = "" Then
-                cap = False
+                AllIn = False
                 aa = Now
                 DapiESP(ListView1.Items(Counter).SubItems(0).Text, "I have not yet received your Holds, Please send them in now", 5000)
                 bf = Now
-                Dim myalsdk As TimeSpan = bf.Subtract(aa)
+                Dim MySpan As TimeSpan = bf.Subtract(aa)
 
-                While (myalsdk.TotalMilliseconds < interval)
+                While (MySpan.TotalMilliseconds < interval)
 
                     bf = Now
-                    myalsdk = bf.Subtract(aa)
+                    MySpan = bf.Subtract(aa)
                 End While
             End If
         Next
-        If cap = True Then MsgBox("All Ok")
+        If AllIn = True Then MsgBox("All Ok")
     End Sub
 
 

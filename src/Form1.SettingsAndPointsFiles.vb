@@ -402,13 +402,13 @@ Partial Public Class Form1
         If filename <> "" Then
             RTB_Points.Text = "============Round Points==============="
             RTB_Points.AppendText(ChrW(13) & ChrW(10)) 'new line
-            RTB_Points.AppendText(rtb_pointsround.Text)
+            RTB_Points.AppendText(RTB_pointsround.Text)
             RTB_Points.AppendText("============Daily Points===============")
             RTB_Points.AppendText(ChrW(13) & ChrW(10)) 'new line
-            RTB_Points.AppendText(rtb_pointsday.Text)
+            RTB_Points.AppendText(RTB_pointsday.Text)
             RTB_Points.AppendText("===========Monthly Points==============")
             RTB_Points.AppendText(ChrW(13) & ChrW(10)) 'new line
-            RTB_Points.AppendText(rtb_pointsmonth.Text)
+            RTB_Points.AppendText(RTB_pointsmonth.Text)
             ' The week-by-week text gets no banner of its own because loadpointsfile keeps it
             ' starting at its banner.
             RTB_Points.AppendText(RTB_weekbyweek.Text)
@@ -423,9 +423,9 @@ Partial Public Class Form1
 
             RTB_Points.LoadFile(filename, RichTextBoxStreamType.PlainText)
             RTB_Points.AppendText(vbLf)
-            Dim someint, someint2, FoundPos, NamePos, DayPos, MonthPos, WeekPos As Integer
+            Dim Entry, EndPos, RoundPos, NamePos, DayPos, MonthPos, WeekPos As Integer
 
-            FoundPos = InStr(1, RTB_Points.Text, "============Round Points===============")
+            RoundPos = InStr(1, RTB_Points.Text, "============Round Points===============")
             DayPos = InStr(1, RTB_Points.Text, "============Daily Points===============")
             MonthPos = InStr(1, RTB_Points.Text, "===========Monthly Points==============")
             WeekPos = InStr(1, RTB_Points.Text, "=========Week by Week Points============")
@@ -433,7 +433,7 @@ Partial Public Class Form1
             ' under-10 length check discards.
             If WeekPos < 1 Then WeekPos = RTB_Points.TextLength
 
-            If FoundPos < 1 Or DayPos < 1 Or MonthPos < 1 Then
+            If RoundPos < 1 Or DayPos < 1 Or MonthPos < 1 Then
                 MsgBox("Error Unable to Load, Unsupported File")
             Else
 
@@ -452,28 +452,28 @@ Partial Public Class Form1
 
                 ' A gap of exactly 40 is the banner line alone, so a section is read only when it
                 ' holds at least one entry.
-                If DayPos - FoundPos > 40 Then
-                    someint = 0
+                If DayPos - RoundPos > 40 Then
+                    Entry = 0
                     ' Each entry is "name = points" ending in a newline; the name ends at the
                     ' first " = ", points that are not a number make CInt throw, and more entries
                     ' than the array holds make SetValue throw.
                     Do While NamePos < DayPos
                         'find the next " = "
-                        someint2 = InStr(NamePos, RTB_Points.Text, " = ")
-                        tb_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, someint2 - NamePos)
-                        myarround.SetValue(tb_pointsmanual.Text, someint)
-                        NamePos = someint2 + 3
+                        EndPos = InStr(NamePos, RTB_Points.Text, " = ")
+                        TB_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, EndPos - NamePos)
+                        myarround.SetValue(TB_pointsmanual.Text, Entry)
+                        NamePos = EndPos + 3
 
-                        someint2 = InStr(NamePos, RTB_Points.Text, vbLf)
-                        tb_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, someint2 - NamePos)
+                        EndPos = InStr(NamePos, RTB_Points.Text, vbLf)
+                        TB_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, EndPos - NamePos)
 
-                        myarround2.SetValue(CInt(tb_pointsmanual.Text), someint)
-                        NamePos = someint2 + 1
-                        someint += 1
+                        myarround2.SetValue(CInt(TB_pointsmanual.Text), Entry)
+                        NamePos = EndPos + 1
+                        Entry += 1
                     Loop
                 End If
 
-                someint = 0
+                Entry = 0
                 ' After the round loop NamePos sits on the daily banner; adding 40 skips it, e.g.
                 ' DayPos 120 puts the first daily entry at 160.
                 NamePos += 40
@@ -482,36 +482,36 @@ Partial Public Class Form1
 
                     Do While NamePos < MonthPos
                         'find the next " = "
-                        someint2 = InStr(NamePos, RTB_Points.Text, " = ")
-                        tb_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, someint2 - NamePos)
-                        myarrday.SetValue(tb_pointsmanual.Text, someint)
-                        NamePos = someint2 + 3
-                        someint2 = InStr(NamePos, RTB_Points.Text, vbLf)
-                        tb_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, someint2 - NamePos)
+                        EndPos = InStr(NamePos, RTB_Points.Text, " = ")
+                        TB_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, EndPos - NamePos)
+                        myarrday.SetValue(TB_pointsmanual.Text, Entry)
+                        NamePos = EndPos + 3
+                        EndPos = InStr(NamePos, RTB_Points.Text, vbLf)
+                        TB_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, EndPos - NamePos)
 
-                        myarrday2.SetValue(CInt(tb_pointsmanual.Text), someint)
+                        myarrday2.SetValue(CInt(TB_pointsmanual.Text), Entry)
 
-                        NamePos = someint2 + 1
-                        someint += 1
+                        NamePos = EndPos + 1
+                        Entry += 1
                     Loop
                 End If
 
-                someint = 0
+                Entry = 0
                 NamePos += 40
                 If WeekPos - MonthPos > 40 Then
 
                     Do While NamePos < WeekPos
                         'find the next " = "
-                        someint2 = InStr(NamePos, RTB_Points.Text, " = ")
-                        tb_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, someint2 - NamePos)
-                        myarrmonth.SetValue(tb_pointsmanual.Text, someint)
-                        NamePos = someint2 + 3
-                        someint2 = InStr(NamePos, RTB_Points.Text, vbLf)
-                        tb_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, someint2 - NamePos)
+                        EndPos = InStr(NamePos, RTB_Points.Text, " = ")
+                        TB_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, EndPos - NamePos)
+                        myarrmonth.SetValue(TB_pointsmanual.Text, Entry)
+                        NamePos = EndPos + 3
+                        EndPos = InStr(NamePos, RTB_Points.Text, vbLf)
+                        TB_pointsmanual.Text = Mid(RTB_Points.Text, NamePos, EndPos - NamePos)
 
-                        myarrmonth2.SetValue(CInt(tb_pointsmanual.Text), someint)
-                        NamePos = someint2 + 1
-                        someint += 1
+                        myarrmonth2.SetValue(CInt(TB_pointsmanual.Text), Entry)
+                        NamePos = EndPos + 1
+                        Entry += 1
                     Loop
                 End If
 

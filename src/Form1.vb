@@ -30,7 +30,7 @@ Partial Public Class Form1
     Friend WithEvents MenuItem3 As MenuItem
     Friend WithEvents MenuItem2 As MenuItem
     Friend WithEvents MainMenu1 As MainMenu
-    Friend WithEvents tb_pointsmanual As TextBox
+    Friend WithEvents TB_pointsmanual As TextBox
     Friend WithEvents Button_addpoints As Button
     Friend WithEvents NUD_manualadd As NumericUpDown
     Friend WithEvents NUD_Payout6 As NumericUpDown
@@ -152,12 +152,12 @@ Partial Public Class Form1
     Friend WithEvents NUD_Payout3 As NumericUpDown
     Friend WithEvents CB_Pointsround As ComboBox
     Friend WithEvents Button_saypoints As Button
-    Friend WithEvents rtb_pointsday As RichTextBox
+    Friend WithEvents RTB_pointsday As RichTextBox
     Friend WithEvents Button_pointsmonth As Button
     Friend WithEvents Button_pointsday As Button
     Friend WithEvents Button_pointsround As Button
-    Friend WithEvents rtb_pointsmonth As RichTextBox
-    Friend WithEvents rtb_pointsround As RichTextBox
+    Friend WithEvents RTB_pointsmonth As RichTextBox
+    Friend WithEvents RTB_pointsround As RichTextBox
     Friend WithEvents Label35 As Label
     Friend WithEvents CB_WildReel As CheckBox
     Friend WithEvents NUD_Payout9 As NumericUpDown

@@ -18,7 +18,7 @@ Public Class RoundTests
     End Function
 
     Private Shared Function DayPoints(ByVal form As Form1, ByVal name As String) As Integer
-        Return Regex.Match(form.rtb_pointsday.Text, "(?m)^" & name & " = (-?\d+)").Groups(1).Value
+        Return Regex.Match(form.RTB_pointsday.Text, "(?m)^" & name & " = (-?\d+)").Groups(1).Value
     End Function
 
     <Fact>
@@ -59,7 +59,7 @@ Public Class RoundTests
         Dim final As String = SaidSince("Host:  ** Sending Final Spins ** ")
         For Each name In New String() {"Anna", "Bob", "Cleo"}
             ' The final credits are the day's, with what the spin won added.
-            Dim won As Match = Regex.Match(form.rtb_pointsround.Text, "(?m)^" & name & " = (\d+)")
+            Dim won As Match = Regex.Match(form.RTB_pointsround.Text, "(?m)^" & name & " = (\d+)")
             Dim credits As Integer = 2900 + If(won.Success, CInt(won.Groups(1).Value), 0)
             Assert.Equal(credits, DayPoints(form, name))
             Assert.Matches("ESP to " & name & ": FINAL:xxx\d\dxxx\d\dxxx\d\d:xx" & credits & "x", final)
@@ -178,7 +178,7 @@ Public Class RoundTests
         File.AppendAllText("vzchat.txt", "ESP from Dora: register me!")
         form.Button_GetRegs.PerformClick()
         Assert.Equal(New String() {"Anna", "Cleo", "Dora"}, form.ListView1.Items.Cast(Of ListViewItem).Select(Function(item) item.Text).ToArray())
-        Assert.DoesNotContain("Bob", form.rtb_pointsday.Text)
+        Assert.DoesNotContain("Bob", form.RTB_pointsday.Text)
         form.Close()
     End Sub
 

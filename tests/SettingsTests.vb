@@ -122,7 +122,7 @@ Public Class SettingsTests
         Assert.Equal("Error, No Points to Say", Boxes.Single())
         form.Button_pointsday.PerformClick()
         For Each player In New String() {"Anna=30", "Bob=80", "Cleo=50"}
-            form.tb_pointsmanual.Text = player.Split("="c)(0)
+            form.TB_pointsmanual.Text = player.Split("="c)(0)
             form.NUD_manualadd.Value = player.Split("="c)(1)
             form.Button_addpoints.PerformClick()
         Next

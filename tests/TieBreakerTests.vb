@@ -8,7 +8,7 @@ Public Class TieBreakerTests
         Dim form As Form1 = StartedForm()
         form.Button_pointsday.PerformClick()
         For Each player In players
-            form.tb_pointsmanual.Text = player.Split("="c)(0)
+            form.TB_pointsmanual.Text = player.Split("="c)(0)
             form.NUD_manualadd.Value = player.Split("="c)(1)
             form.Button_addpoints.PerformClick()
         Next
