@@ -295,10 +295,7 @@ Partial Public Class Form1
 #Region " Public Variables & Arrays "
 
 
-    ''' <summary>
-    ''' Declared As Object, so member access on it is late-bound and unchecked at compile time.
-    ''' </summary>
-    Public Shared recoverpath As Object            'To take the path they want and to give to the recover source
+    Public Shared recoverpath As String            'To take the path they want and to give to the recover source
     ''' <summary>
     ''' These totals are Shared, so all Form1 instances use one copy for the life of the process.
     ''' Opening a new form does not reset them. With VB's default overflow checking, going past
